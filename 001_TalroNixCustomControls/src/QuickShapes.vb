@@ -1,0 +1,98 @@
+Imports System
+Imports System.Drawing
+Imports System.Runtime.CompilerServices
+Imports System.Windows.Forms
+
+Public Class QuickShapes
+    Inherits Control
+
+    Enum Shapes
+        Regtangle = 1
+        Ellipse = 2
+        HorizontalLine = 3
+    End Enum
+    Private m_Shape As Shapes = Shapes.Regtangle
+    Private m_FillColor As Color
+    Private m_PenColor As Color
+
+    Private m_bmpOffscreen As Bitmap = Nothing
+
+
+    Public Shared Sub main()
+
+
+    End Sub
+
+    Public Property Shape() As Shapes
+        Get
+            Return m_Shape
+        End Get
+        Set(ByVal Value As Shapes)
+            m_Shape = Value
+        End Set
+    End Property
+
+    Public Property FillColor() As Color
+        Get
+            Return m_FillColor
+        End Get
+        Set(ByVal Value As Color)
+            m_FillColor = Value
+        End Set
+    End Property
+
+    Public Property PenColor() As Color
+        Get
+            Return m_PenColor
+        End Get
+        Set(ByVal Value As Color)
+            m_PenColor = Value
+        End Set
+    End Property
+
+    Public ReadOnly Property Handled() As Boolean
+        Get
+            Return False
+        End Get
+    End Property
+
+    Protected Overrides Sub OnPaint(ByVal pe As PaintEventArgs)
+        Dim orgPen As Pen = New Pen(m_PenColor)
+        Dim orfFillBrush As SolidBrush = New SolidBrush(m_FillColor)
+        Dim image As Image = Nothing
+        Dim imgAttr As Imaging.ImageAttributes = New Imaging.ImageAttributes
+        Dim textFor As SolidBrush = New SolidBrush(Me.ForeColor)
+        Dim x As Integer = 0
+        Dim y As Integer = 0
+        ' Width and Height must both be positive, because a zero size makes the Bitmap constructor
+        ' throw.
+        m_bmpOffscreen = New Bitmap(Width, Height)
+        Dim g As Graphics = Graphics.FromImage(m_bmpOffscreen)
+        Dim rect As Rectangle
+        ' Clearing first lets the corners outside the ellipse, or the area under the line, show
+        ' BackColor.
+        g.Clear(Me.BackColor)
+        orgPen = New Pen(m_PenColor)
+        rect = New Rectangle(Left, Top, Width, Height)
+        Select Case m_Shape
+            Case Is = Shapes.Regtangle
+                g.FillRectangle(orfFillBrush, 0, 0, Width, Height)
+                ' The outline uses Width - 1 and Height - 1 so its right and bottom edges stay on
+                ' the last pixel; a 100 x 40 control draws columns 0 to 99.
+                g.DrawRectangle(orgPen, 0, 0, Width - 1, Height - 1)
+            Case Is = Shapes.Ellipse
+                g.DrawEllipse(orgPen, 0, 0, Width, Height)
+                g.FillEllipse(orfFillBrush, 0, 0, Width, Height)
+            Case Is = Shapes.HorizontalLine
+                g.DrawLine(orgPen, 0, 0, Width, 0)
+            ' A Shape value outside 1 to 3 leaves only the background.
+            Case Else
+        End Select
+
+        pe.Graphics.DrawImage(m_bmpOffscreen, 0, 0)
+        g.Dispose()
+        ' The bitmap is built anew on every paint, so it is released once copied.
+        m_bmpOffscreen.Dispose()
+    End Sub
+
+End Class
