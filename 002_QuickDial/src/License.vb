@@ -115,7 +115,7 @@ Public Class License
   End Sub
 
   Private Shared Function Filename() As String
-    Return sTD & TalroNix.WMLib.Strings.Hexof(sTF, True).ToLower
+    Return sTD & TalroNix.WMLib.Conversion.HexEncode(sTF, True).ToLower
   End Function
 
   Public Shared ReadOnly Property Registered As Boolean

@@ -49,9 +49,9 @@ Partial Class UserControlPlaceCall
         Me.PictureButtonHome.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonHome.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonHome.Icon = Nothing
-        Me.PictureButtonHome.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.DrawAtBottomCenter
+        Me.PictureButtonHome.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.BottomCentre
         Me.PictureButtonHome.Image = Nothing
-        Me.PictureButtonHome.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.DrawAtCenter
+        Me.PictureButtonHome.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
         Me.PictureButtonHome.ImageDisabled = Nothing
         Me.PictureButtonHome.ImageMarginBottom = 0
         Me.PictureButtonHome.ImageMarginLeft = 0
@@ -78,7 +78,7 @@ Partial Class UserControlPlaceCall
         Me.PictureButtonHome.SelectedState = False
         Me.PictureButtonHome.Size = New System.Drawing.Size(70, 70)
         Me.PictureButtonHome.TabIndex = 30
-        Me.PictureButtonHome.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.DrawAtBottomCenter
+        Me.PictureButtonHome.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButtonHome.TextMargin = 0
         '
         'PictureButtonWork
@@ -92,9 +92,9 @@ Partial Class UserControlPlaceCall
         Me.PictureButtonWork.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonWork.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonWork.Icon = Nothing
-        Me.PictureButtonWork.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.DrawAtBottomCenter
+        Me.PictureButtonWork.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.BottomCentre
         Me.PictureButtonWork.Image = Nothing
-        Me.PictureButtonWork.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.DrawAtCenter
+        Me.PictureButtonWork.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
         Me.PictureButtonWork.ImageDisabled = Nothing
         Me.PictureButtonWork.ImageMarginBottom = 0
         Me.PictureButtonWork.ImageMarginLeft = 0
@@ -121,7 +121,7 @@ Partial Class UserControlPlaceCall
         Me.PictureButtonWork.SelectedState = False
         Me.PictureButtonWork.Size = New System.Drawing.Size(70, 70)
         Me.PictureButtonWork.TabIndex = 31
-        Me.PictureButtonWork.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.DrawAtBottomCenter
+        Me.PictureButtonWork.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButtonWork.TextMargin = 0
         '
         'PictureButtonMobile
@@ -136,9 +136,9 @@ Partial Class UserControlPlaceCall
         Me.PictureButtonMobile.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonMobile.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonMobile.Icon = Nothing
-        Me.PictureButtonMobile.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.DrawAtBottomCenter
+        Me.PictureButtonMobile.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.BottomCentre
         Me.PictureButtonMobile.Image = Nothing
-        Me.PictureButtonMobile.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.DrawAtCenter
+        Me.PictureButtonMobile.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
         Me.PictureButtonMobile.ImageDisabled = Nothing
         Me.PictureButtonMobile.ImageMarginBottom = 0
         Me.PictureButtonMobile.ImageMarginLeft = 0
@@ -165,7 +165,7 @@ Partial Class UserControlPlaceCall
         Me.PictureButtonMobile.SelectedState = False
         Me.PictureButtonMobile.Size = New System.Drawing.Size(70, 70)
         Me.PictureButtonMobile.TabIndex = 32
-        Me.PictureButtonMobile.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.DrawAtBottomCenter
+        Me.PictureButtonMobile.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButtonMobile.TextMargin = 0
         '
         'Button1
@@ -196,9 +196,9 @@ Partial Class UserControlPlaceCall
         Me.PictureButtonName.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonName.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonName.Icon = Nothing
-        Me.PictureButtonName.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.DrawAtBottomCenter
+        Me.PictureButtonName.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.BottomCentre
         Me.PictureButtonName.Image = Nothing
-        Me.PictureButtonName.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.DrawAtCenter
+        Me.PictureButtonName.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
         Me.PictureButtonName.ImageDisabled = Nothing
         Me.PictureButtonName.ImageMarginBottom = 0
         Me.PictureButtonName.ImageMarginLeft = 0
@@ -226,7 +226,7 @@ Partial Class UserControlPlaceCall
         Me.PictureButtonName.Size = New System.Drawing.Size(137, 81)
         Me.PictureButtonName.TabIndex = 36
         Me.PictureButtonName.Text = "[Name]"
-        Me.PictureButtonName.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCenter
+        Me.PictureButtonName.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCentre
         Me.PictureButtonName.TextMargin = 0
         '
         'PictureButtonContactPicture
@@ -240,9 +240,9 @@ Partial Class UserControlPlaceCall
         Me.PictureButtonContactPicture.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonContactPicture.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonContactPicture.Icon = Nothing
-        Me.PictureButtonContactPicture.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.DrawAtBottomCenter
+        Me.PictureButtonContactPicture.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.BottomCentre
         Me.PictureButtonContactPicture.Image = Nothing
-        Me.PictureButtonContactPicture.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.DrawAtTopLeft
+        Me.PictureButtonContactPicture.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.TopLeft
         Me.PictureButtonContactPicture.ImageDisabled = Nothing
         Me.PictureButtonContactPicture.ImageMarginBottom = 0
         Me.PictureButtonContactPicture.ImageMarginLeft = 0
@@ -269,7 +269,7 @@ Partial Class UserControlPlaceCall
         Me.PictureButtonContactPicture.SelectedState = False
         Me.PictureButtonContactPicture.Size = New System.Drawing.Size(79, 81)
         Me.PictureButtonContactPicture.TabIndex = 38
-        Me.PictureButtonContactPicture.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.DrawAtBottomCenter
+        Me.PictureButtonContactPicture.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButtonContactPicture.TextMargin = 0
         '
         'UserControlPlaceCall

@@ -43,9 +43,9 @@ Partial Class UserControlSelectContact
         Me.PictureButtonUp.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonUp.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonUp.Icon = Nothing
-        Me.PictureButtonUp.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCenter
+        Me.PictureButtonUp.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCentre
         Me.PictureButtonUp.Image = Nothing
-        Me.PictureButtonUp.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCenter
+        Me.PictureButtonUp.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
         Me.PictureButtonUp.ImageDisabled = Nothing
         Me.PictureButtonUp.ImageMarginBottom = 0
         Me.PictureButtonUp.ImageMarginLeft = 0
@@ -69,7 +69,7 @@ Partial Class UserControlSelectContact
         Me.PictureButtonUp.SelectedState = False
         Me.PictureButtonUp.Size = New System.Drawing.Size(113, 50)
         Me.PictureButtonUp.TabIndex = 4
-        Me.PictureButtonUp.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCenter
+        Me.PictureButtonUp.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCentre
         Me.PictureButtonUp.TextMargin = 0
         '
         'PictureButtonDown
@@ -83,9 +83,9 @@ Partial Class UserControlSelectContact
         Me.PictureButtonDown.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonDown.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonDown.Icon = Nothing
-        Me.PictureButtonDown.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCenter
+        Me.PictureButtonDown.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCentre
         Me.PictureButtonDown.Image = Nothing
-        Me.PictureButtonDown.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCenter
+        Me.PictureButtonDown.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
         Me.PictureButtonDown.ImageDisabled = Nothing
         Me.PictureButtonDown.ImageMarginBottom = 0
         Me.PictureButtonDown.ImageMarginLeft = 0
@@ -109,7 +109,7 @@ Partial Class UserControlSelectContact
         Me.PictureButtonDown.SelectedState = False
         Me.PictureButtonDown.Size = New System.Drawing.Size(113, 50)
         Me.PictureButtonDown.TabIndex = 5
-        Me.PictureButtonDown.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCenter
+        Me.PictureButtonDown.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCentre
         Me.PictureButtonDown.TextMargin = 0
         '
         'UserControlSelectContact

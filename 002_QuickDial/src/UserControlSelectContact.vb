@@ -147,7 +147,7 @@ Public Class UserControlSelectContact
     ''' <summary>
     ''' The display name follows Settings.ShowNamesAs. Any other value falls back to FileAs.
     ''' </summary>
-    Public Shared Sub Add(ByVal sContact As Contacts.Contact, ByVal iID As ItemId)
+    Public Shared Sub Add(ByVal sContact As Contacts.ContactRecord, ByVal iID As ItemId)
         Dim sItem As Listbox = Nothing
         Select Case Settings.ShowNamesAs
             Case Contacts.ShowAs.FirstNameLastName

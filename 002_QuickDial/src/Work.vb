@@ -10,7 +10,7 @@ Public Class Work
       End Get
    End Property
 
-   Public Shared ReadOnly Property Contact(ByVal iIndex) As Contacts.a
+   Public Shared ReadOnly Property Contact(ByVal iIndex) As Contacts.ContactRecord
       Get
          Dim node As Object = m_Contact.Item(iIndex)
 
@@ -44,7 +44,7 @@ Public Class Work
       Next
 
       For i = 1 To m_Contact.Count
-         Dim oContact As Contacts.a = m_Contact.Item(i - 1)
+         Dim oContact As Contacts.ContactRecord = m_Contact.Item(i - 1)
          c = oContact.FileAs
          iChar = Contacts.IndexPosition(c)
          If iChar = -1 Then
@@ -70,7 +70,7 @@ Public Class Work
       m_Contact.Clear()
    End Sub
 
-   Public Shared Sub Add(ByVal sContact As Contacts.a)
+   Public Shared Sub Add(ByVal sContact As Contacts.ContactRecord)
       m_Contact.Add(sContact)
    End Sub
 

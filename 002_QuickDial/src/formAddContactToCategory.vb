@@ -58,7 +58,7 @@ Public Class formAddContactToCategory
         ' With nothing selected the form stays open.
         If ListBoxContacts.SelectedIndex < 0 Then Exit Sub
 
-        Dim selectedContact As Contacts.ContactDetails = Contacts.Contact(iIndex(ListBoxContacts.SelectedIndex))
+        Dim selectedContact As Contacts.ContactRecord = Contacts.Contact(iIndex(ListBoxContacts.SelectedIndex))
         With selectedContact
             .CategoryUpdateStatus = Contacts.CategoryUpdateStatus.Add
             Select Case userControlSettings.ContactType

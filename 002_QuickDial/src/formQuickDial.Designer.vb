@@ -57,9 +57,9 @@ Partial Class formQuickDial
     Me.PictureButtonMenu3.ForeColorWhenPushed = System.Drawing.Color.Empty
     Me.PictureButtonMenu3.ForeColorWhenSelected = System.Drawing.Color.Empty
     Me.PictureButtonMenu3.Icon = Nothing
-    Me.PictureButtonMenu3.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCenter
+    Me.PictureButtonMenu3.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCentre
     Me.PictureButtonMenu3.Image = Nothing
-    Me.PictureButtonMenu3.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCenter
+    Me.PictureButtonMenu3.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
     Me.PictureButtonMenu3.ImageDisabled = Nothing
     Me.PictureButtonMenu3.ImageMarginBottom = 0
     Me.PictureButtonMenu3.ImageMarginLeft = 0
@@ -86,7 +86,7 @@ Partial Class formQuickDial
     Me.PictureButtonMenu3.SelectedState = False
     Me.PictureButtonMenu3.Size = New System.Drawing.Size(73, 55)
     Me.PictureButtonMenu3.TabIndex = 2
-    Me.PictureButtonMenu3.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCenter
+    Me.PictureButtonMenu3.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCentre
     Me.PictureButtonMenu3.TextMargin = 0
     '
     'PictureButtonMenu2
@@ -100,9 +100,9 @@ Partial Class formQuickDial
     Me.PictureButtonMenu2.ForeColorWhenPushed = System.Drawing.Color.Empty
     Me.PictureButtonMenu2.ForeColorWhenSelected = System.Drawing.Color.Empty
     Me.PictureButtonMenu2.Icon = Nothing
-    Me.PictureButtonMenu2.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCenter
+    Me.PictureButtonMenu2.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCentre
     Me.PictureButtonMenu2.Image = Nothing
-    Me.PictureButtonMenu2.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCenter
+    Me.PictureButtonMenu2.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
     Me.PictureButtonMenu2.ImageDisabled = Nothing
     Me.PictureButtonMenu2.ImageMarginBottom = 0
     Me.PictureButtonMenu2.ImageMarginLeft = 0
@@ -129,7 +129,7 @@ Partial Class formQuickDial
     Me.PictureButtonMenu2.SelectedState = False
     Me.PictureButtonMenu2.Size = New System.Drawing.Size(73, 55)
     Me.PictureButtonMenu2.TabIndex = 1
-    Me.PictureButtonMenu2.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCenter
+    Me.PictureButtonMenu2.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCentre
     Me.PictureButtonMenu2.TextMargin = 0
     '
     'PictureButtonMenu1
@@ -143,9 +143,9 @@ Partial Class formQuickDial
     Me.PictureButtonMenu1.ForeColorWhenPushed = System.Drawing.Color.Empty
     Me.PictureButtonMenu1.ForeColorWhenSelected = System.Drawing.Color.Empty
     Me.PictureButtonMenu1.Icon = Nothing
-    Me.PictureButtonMenu1.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCenter
+    Me.PictureButtonMenu1.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCentre
     Me.PictureButtonMenu1.Image = Nothing
-    Me.PictureButtonMenu1.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCenter
+    Me.PictureButtonMenu1.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
     Me.PictureButtonMenu1.ImageDisabled = Nothing
     Me.PictureButtonMenu1.ImageMarginBottom = 0
     Me.PictureButtonMenu1.ImageMarginLeft = 0
@@ -172,7 +172,7 @@ Partial Class formQuickDial
     Me.PictureButtonMenu1.SelectedState = False
     Me.PictureButtonMenu1.Size = New System.Drawing.Size(73, 55)
     Me.PictureButtonMenu1.TabIndex = 0
-    Me.PictureButtonMenu1.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCenter
+    Me.PictureButtonMenu1.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCentre
     Me.PictureButtonMenu1.TextMargin = 0
     '
     'PictureButtonBorder
@@ -187,9 +187,9 @@ Partial Class formQuickDial
     Me.PictureButtonBorder.ForeColorWhenPushed = System.Drawing.Color.Empty
     Me.PictureButtonBorder.ForeColorWhenSelected = System.Drawing.Color.Empty
     Me.PictureButtonBorder.Icon = Nothing
-    Me.PictureButtonBorder.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCenter
+    Me.PictureButtonBorder.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCentre
     Me.PictureButtonBorder.Image = Nothing
-    Me.PictureButtonBorder.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCenter
+    Me.PictureButtonBorder.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
     Me.PictureButtonBorder.ImageDisabled = Nothing
     Me.PictureButtonBorder.ImageMarginBottom = 0
     Me.PictureButtonBorder.ImageMarginLeft = 0
@@ -216,7 +216,7 @@ Partial Class formQuickDial
     Me.PictureButtonBorder.SelectedState = False
     Me.PictureButtonBorder.Size = New System.Drawing.Size(240, 60)
     Me.PictureButtonBorder.TabIndex = 0
-    Me.PictureButtonBorder.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCenter
+    Me.PictureButtonBorder.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCentre
     Me.PictureButtonBorder.TextMargin = 0
     '
     'formQuickDial

@@ -57,9 +57,9 @@ Partial Class formRegistration
         Me.PictureButtonQuickDialLogo.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonQuickDialLogo.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonQuickDialLogo.Icon = Nothing
-        Me.PictureButtonQuickDialLogo.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCenter
+        Me.PictureButtonQuickDialLogo.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCentre
         Me.PictureButtonQuickDialLogo.Image = Nothing
-        Me.PictureButtonQuickDialLogo.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCenter
+        Me.PictureButtonQuickDialLogo.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
         Me.PictureButtonQuickDialLogo.ImageDisabled = Nothing
         Me.PictureButtonQuickDialLogo.ImageMarginBottom = 0
         Me.PictureButtonQuickDialLogo.ImageMarginLeft = 0
@@ -86,7 +86,7 @@ Partial Class formRegistration
         Me.PictureButtonQuickDialLogo.SelectedState = False
         Me.PictureButtonQuickDialLogo.Size = New System.Drawing.Size(35, 35)
         Me.PictureButtonQuickDialLogo.TabIndex = 0
-        Me.PictureButtonQuickDialLogo.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCenter
+        Me.PictureButtonQuickDialLogo.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCentre
         Me.PictureButtonQuickDialLogo.TextMargin = 0
         '
         'LabelHeading

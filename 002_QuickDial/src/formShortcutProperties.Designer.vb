@@ -85,9 +85,9 @@ Partial Class formShortcutProperties
         Me.PictureButtonIcon.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonIcon.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonIcon.Icon = Nothing
-        Me.PictureButtonIcon.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCenter
+        Me.PictureButtonIcon.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCentre
         Me.PictureButtonIcon.Image = Nothing
-        Me.PictureButtonIcon.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCenter
+        Me.PictureButtonIcon.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
         Me.PictureButtonIcon.ImageDisabled = Nothing
         Me.PictureButtonIcon.ImageMarginBottom = 0
         Me.PictureButtonIcon.ImageMarginLeft = 0
@@ -114,7 +114,7 @@ Partial Class formShortcutProperties
         Me.PictureButtonIcon.SelectedState = False
         Me.PictureButtonIcon.Size = New System.Drawing.Size(35, 35)
         Me.PictureButtonIcon.TabIndex = 10
-        Me.PictureButtonIcon.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCenter
+        Me.PictureButtonIcon.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCentre
         Me.PictureButtonIcon.TextMargin = 0
         '
         'Label3

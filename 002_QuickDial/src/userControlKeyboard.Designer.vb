@@ -326,9 +326,9 @@ Partial Class userControlKeyboard
         Me.PictureButtonSearchType.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonSearchType.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonSearchType.Icon = Nothing
-        Me.PictureButtonSearchType.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCenter
+        Me.PictureButtonSearchType.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCentre
         Me.PictureButtonSearchType.Image = Nothing
-        Me.PictureButtonSearchType.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCenter
+        Me.PictureButtonSearchType.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
         Me.PictureButtonSearchType.ImageDisabled = Nothing
         Me.PictureButtonSearchType.ImageMarginBottom = 0
         Me.PictureButtonSearchType.ImageMarginLeft = 0
@@ -355,7 +355,7 @@ Partial Class userControlKeyboard
         Me.PictureButtonSearchType.SelectedState = False
         Me.PictureButtonSearchType.Size = New System.Drawing.Size(40, 35)
         Me.PictureButtonSearchType.TabIndex = 0
-        Me.PictureButtonSearchType.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCenter
+        Me.PictureButtonSearchType.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCentre
         Me.PictureButtonSearchType.TextMargin = 0
         '
         'TextBoxSearchString

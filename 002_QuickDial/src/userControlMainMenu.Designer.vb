@@ -36,9 +36,9 @@ Partial Class userControlMainMenu
         Me.PictureButtonQuickDialImage.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonQuickDialImage.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonQuickDialImage.Icon = Nothing
-        Me.PictureButtonQuickDialImage.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.center
+        Me.PictureButtonQuickDialImage.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCentre
         Me.PictureButtonQuickDialImage.Image = Nothing
-        Me.PictureButtonQuickDialImage.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.center
+        Me.PictureButtonQuickDialImage.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.MiddleCentre
         Me.PictureButtonQuickDialImage.ImageDisabled = Nothing
         Me.PictureButtonQuickDialImage.ImageMarginBottom = 0
         Me.PictureButtonQuickDialImage.ImageMarginLeft = 0
@@ -65,7 +65,7 @@ Partial Class userControlMainMenu
         Me.PictureButtonQuickDialImage.SelectedState = False
         Me.PictureButtonQuickDialImage.Size = New System.Drawing.Size(240, 234)
         Me.PictureButtonQuickDialImage.TabIndex = 0
-        Me.PictureButtonQuickDialImage.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.center
+        Me.PictureButtonQuickDialImage.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleCentre
         Me.PictureButtonQuickDialImage.TextMargin = 0
         '
         'PictureButtonUnregistered
@@ -81,7 +81,7 @@ Partial Class userControlMainMenu
         Me.PictureButtonUnregistered.ForeColorWhenPushed = System.Drawing.Color.Empty
         Me.PictureButtonUnregistered.ForeColorWhenSelected = System.Drawing.Color.Empty
         Me.PictureButtonUnregistered.Icon = Nothing
-        Me.PictureButtonUnregistered.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.center
+        Me.PictureButtonUnregistered.IconAlign = TalroNix.PictureButton.PictureButton.IconAlignment.MiddleCentre
         Me.PictureButtonUnregistered.Image = Nothing
         Me.PictureButtonUnregistered.ImageAlign = TalroNix.PictureButton.PictureButton.ImageAlignment.bottomRight
         Me.PictureButtonUnregistered.ImageDisabled = Nothing
@@ -111,7 +111,7 @@ Partial Class userControlMainMenu
         Me.PictureButtonUnregistered.Size = New System.Drawing.Size(232, 25)
         Me.PictureButtonUnregistered.TabIndex = 1
         Me.PictureButtonUnregistered.Text = "Unregistered msg set at runtime"
-        Me.PictureButtonUnregistered.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.centerRight
+        Me.PictureButtonUnregistered.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.MiddleRight
         Me.PictureButtonUnregistered.TextMargin = 0
         '
         'userControlMainMenu

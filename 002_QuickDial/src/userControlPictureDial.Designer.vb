@@ -67,7 +67,7 @@ Partial Class userControlPictureDial
         Me.PictureButton9.SelectedState = False
         Me.PictureButton9.Size = New System.Drawing.Size(80, 78)
         Me.PictureButton9.TabIndex = 8
-        Me.PictureButton9.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.PictureButton9.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButton9.TextMargin = -3
         '
         'PictureButton8
@@ -105,7 +105,7 @@ Partial Class userControlPictureDial
         Me.PictureButton8.SelectedState = False
         Me.PictureButton8.Size = New System.Drawing.Size(80, 78)
         Me.PictureButton8.TabIndex = 7
-        Me.PictureButton8.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.PictureButton8.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButton8.TextMargin = -3
         '
         'PictureButton7
@@ -143,7 +143,7 @@ Partial Class userControlPictureDial
         Me.PictureButton7.SelectedState = False
         Me.PictureButton7.Size = New System.Drawing.Size(80, 78)
         Me.PictureButton7.TabIndex = 6
-        Me.PictureButton7.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.PictureButton7.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButton7.TextMargin = -3
         '
         'PictureButton6
@@ -181,7 +181,7 @@ Partial Class userControlPictureDial
         Me.PictureButton6.SelectedState = False
         Me.PictureButton6.Size = New System.Drawing.Size(80, 78)
         Me.PictureButton6.TabIndex = 5
-        Me.PictureButton6.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.PictureButton6.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButton6.TextMargin = -3
         '
         'PictureButton5
@@ -219,7 +219,7 @@ Partial Class userControlPictureDial
         Me.PictureButton5.SelectedState = False
         Me.PictureButton5.Size = New System.Drawing.Size(80, 78)
         Me.PictureButton5.TabIndex = 4
-        Me.PictureButton5.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.PictureButton5.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButton5.TextMargin = -3
         '
         'PictureButton4
@@ -257,7 +257,7 @@ Partial Class userControlPictureDial
         Me.PictureButton4.SelectedState = False
         Me.PictureButton4.Size = New System.Drawing.Size(80, 78)
         Me.PictureButton4.TabIndex = 3
-        Me.PictureButton4.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.PictureButton4.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButton4.TextMargin = -3
         '
         'PictureButton3
@@ -295,7 +295,7 @@ Partial Class userControlPictureDial
         Me.PictureButton3.SelectedState = False
         Me.PictureButton3.Size = New System.Drawing.Size(80, 78)
         Me.PictureButton3.TabIndex = 2
-        Me.PictureButton3.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.PictureButton3.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButton3.TextMargin = -3
         '
         'PictureButton2
@@ -333,7 +333,7 @@ Partial Class userControlPictureDial
         Me.PictureButton2.SelectedState = False
         Me.PictureButton2.Size = New System.Drawing.Size(80, 78)
         Me.PictureButton2.TabIndex = 1
-        Me.PictureButton2.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.PictureButton2.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButton2.TextMargin = -3
         '
         'PictureButton1
@@ -371,7 +371,7 @@ Partial Class userControlPictureDial
         Me.PictureButton1.SelectedState = False
         Me.PictureButton1.Size = New System.Drawing.Size(80, 78)
         Me.PictureButton1.TabIndex = 0
-        Me.PictureButton1.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.PictureButton1.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.PictureButton1.TextMargin = -3
         '
         'userControlPictureDial

@@ -40,7 +40,7 @@ Public Class userControlPictureDial
         formQuickDial.PanelClientArea.Controls.Clear()
         formQuickDial.PanelClientArea.Controls.Add(panelInstance)
         Dim bt As TalroNix.PictureButton.PictureButton
-        Dim ct As Contacts.ContactInfo
+        Dim ct As Contacts.ContactRecord
         With ApplicationButton.AppButton(0)
             .Name = "POPUP"
             .UserControl = UserControl.Control.PopupMenu
@@ -115,7 +115,7 @@ Public Class userControlPictureDial
     ''' </summary>
     Private Shared Sub ContactSelected()
         'Contact was Selected        
-        Dim ct As Contacts.ContactInfo = PictureDial.Contact(iCurrentSelection - 1)
+        Dim ct As Contacts.ContactRecord = PictureDial.Contact(iCurrentSelection - 1)
         Cursor.Current = Cursors.WaitCursor
         Phone.SelectedContactId = ct.ItemID
         UserControl.Open(UserControl.Control.PlaceCall)

@@ -79,7 +79,7 @@ Partial Class userControlPopupMenu
         Me.Option1.SelectedState = False
         Me.Option1.Size = New System.Drawing.Size(72, 70)
         Me.Option1.TabIndex = 0
-        Me.Option1.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.Option1.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.Option1.TextMargin = 0
         '
         'Option2
@@ -123,7 +123,7 @@ Partial Class userControlPopupMenu
         Me.Option2.SelectedState = False
         Me.Option2.Size = New System.Drawing.Size(72, 70)
         Me.Option2.TabIndex = 1
-        Me.Option2.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.Option2.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.Option2.TextMargin = 0
         '
         'Option3
@@ -167,7 +167,7 @@ Partial Class userControlPopupMenu
         Me.Option3.SelectedState = False
         Me.Option3.Size = New System.Drawing.Size(72, 70)
         Me.Option3.TabIndex = 2
-        Me.Option3.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.Option3.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.Option3.TextMargin = 0
         '
         'Option4
@@ -211,7 +211,7 @@ Partial Class userControlPopupMenu
         Me.Option4.SelectedState = False
         Me.Option4.Size = New System.Drawing.Size(72, 70)
         Me.Option4.TabIndex = 3
-        Me.Option4.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.Option4.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.Option4.TextMargin = 0
         '
         'Option5
@@ -255,7 +255,7 @@ Partial Class userControlPopupMenu
         Me.Option5.SelectedState = False
         Me.Option5.Size = New System.Drawing.Size(72, 70)
         Me.Option5.TabIndex = 4
-        Me.Option5.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.Option5.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.Option5.TextMargin = 0
         '
         'Option6
@@ -299,7 +299,7 @@ Partial Class userControlPopupMenu
         Me.Option6.SelectedState = False
         Me.Option6.Size = New System.Drawing.Size(72, 70)
         Me.Option6.TabIndex = 5
-        Me.Option6.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.Option6.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.Option6.TextMargin = 0
         '
         'Option7
@@ -343,7 +343,7 @@ Partial Class userControlPopupMenu
         Me.Option7.SelectedState = False
         Me.Option7.Size = New System.Drawing.Size(72, 70)
         Me.Option7.TabIndex = 6
-        Me.Option7.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.Option7.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.Option7.TextMargin = 0
         '
         'Option8
@@ -387,7 +387,7 @@ Partial Class userControlPopupMenu
         Me.Option8.SelectedState = False
         Me.Option8.Size = New System.Drawing.Size(72, 70)
         Me.Option8.TabIndex = 7
-        Me.Option8.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.Option8.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.Option8.TextMargin = 0
         '
         'Option9
@@ -431,7 +431,7 @@ Partial Class userControlPopupMenu
         Me.Option9.SelectedState = False
         Me.Option9.Size = New System.Drawing.Size(72, 70)
         Me.Option9.TabIndex = 8
-        Me.Option9.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCenter
+        Me.Option9.TextAlign = TalroNix.PictureButton.PictureButton.TextAlignment.BottomCentre
         Me.Option9.TextMargin = 0
         '
         'userControlPopupMenu

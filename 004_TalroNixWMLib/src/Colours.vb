@@ -59,13 +59,13 @@ Public Class Colours
             Public Overrides Function ExecuteFilter(ByVal img As System.Drawing.Image) As System.Drawing.Image
                 ' With any non-positive size the same instance is returned, not a new image.
                 If img.Width <= 0 Or img.Height <= 0 Or _width <= 0 Or _height <= 0 Then Return img
-                Dim g As Graphics
+                Dim g As System.Drawing.Graphics
                 Dim r As Rectangle
                 Dim NewBitmap As Bitmap
                 NewBitmap = New Bitmap(_width, _height)
                 r.Width = 30
                 r.Height = 50
-                g = Graphics.FromImage(NewBitmap)
+                g = System.Drawing.Graphics.FromImage(NewBitmap)
                 g.DrawImage(img, 0, 0, r, GraphicsUnit.Pixel)
                 Return NewBitmap
             End Function
@@ -385,7 +385,7 @@ NextPixel:
 
             Dim dest_bmpImage As New Bitmap(source_clrImage.Width, source_clrImage.Height, Imaging.PixelFormat.Format32bppRgb)
 
-            Dim g As Graphics
+            Dim g As System.Drawing.Graphics
 
             Dim dest_rectImageArea As Rectangle
             Dim hdc As IntPtr
@@ -399,7 +399,7 @@ NextPixel:
                 IImagingFactory.IImagingFactoryInterface)
             imagingFactory.CreateImageFromFile(sImage, sourceImage)
 
-            g = Graphics.FromImage(dest_bmpImage)
+            g = System.Drawing.Graphics.FromImage(dest_bmpImage)
 
             Try
 

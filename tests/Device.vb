@@ -1,0 +1,86 @@
+Imports Microsoft.Win32
+Imports QuickDial
+
+''' <summary>
+''' Sets up the phone for a test as an install would, and answers the dialogs the program opens.
+''' </summary>
+Public Module Device
+    Public Const Key As String = "HKEY_CURRENT_USER\Software\TalroNix\QuickDial"
+    Public ReadOnly LicenseFile As String = "/windows/" & TalroNix.WMLib.Conversion.HexEncode("MSQD-PRODUCT-001", True).ToLower
+    ''' <summary>Captions of the dialogs closed by Answer, in order.</summary>
+    Public ReadOnly Dialogs As New List(Of String)
+
+    Public Const ContactLines As String =
+        "1	Adams, Anna	Anna	Adams	Acme	Favourites, SpeedDial	0101 111111	0101 222222	07700 900001	anna.png" & vbLf &
+        "2	Baker, Ben	Ben	Baker		Work		0101 333333		" & vbLf &
+        "3	Brown, Bella	Bella	Brown	Brown Ltd	Work, SpeedDial	0101 444444		07700 900003	" & vbLf &
+        "4	Carter, Carl	Carl	Carter						" & vbLf &
+        "5	Davies, Dana	Dana	Davies		Favourites, PictureDial			07700 900005	anna.png" & vbLf &
+        "6	_Helpdesk			Acme	Work		0101 999999		" & vbLf
+
+    ''' <summary>
+    ''' A fresh install: no settings or licence yet, the given publisher, a new device folder with
+    ''' the given contacts and owner name.
+    ''' </summary>
+    Public Sub Install(Optional ByVal iPublisher As Integer = 1, Optional ByVal sContacts As String = ContactLines, Optional ByVal sOwner As String = "Jane Smith")
+        Registry.CurrentUser.DeleteSubKeyTree("Software\TalroNix\QuickDial", False)
+        If File.Exists(LicenseFile) Then
+            File.SetAttributes(LicenseFile, FileAttributes.Normal)
+            File.Delete(LicenseFile)
+        End If
+        If iPublisher > 0 Then Registry.SetValue(Key, "Publisher", iPublisher.ToString)
+        Dim sDir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(sDir)
+        Environment.SetEnvironmentVariable("WM_DEVICE_DIR", sDir)
+        File.WriteAllText(DeviceFile("contacts.txt"), sContacts)
+        File.WriteAllText(DeviceFile("state.txt"), "OwnerName=" & sOwner & vbLf)
+        Using oPicture As New Bitmap(20, 30)
+            oPicture.Save(DeviceFile("anna.png"))
+        End Using
+        Dialogs.Clear()
+    End Sub
+
+    Public Function DeviceFile(ByVal sName As String) As String
+        Return Path.Combine(Environment.GetEnvironmentVariable("WM_DEVICE_DIR"), sName)
+    End Function
+
+    ''' <summary>Starts the program as formQuickDial.Main does and waits for the contacts.</summary>
+    Public Function Start() As formQuickDial
+        Dim oForm As formQuickDial = QuickDial.My.MyProject.Forms.formQuickDial
+        oForm.Show()
+        WaitFor(Function() QuickDial.Contacts.Count = File.ReadAllLines(DeviceFile("contacts.txt")).Count(Function(s) s.Contains(vbTab) AndAlso s.Split(vbTab)(1) <> ""))
+        Return oForm
+    End Function
+
+    Public Sub WaitFor(ByVal bDone As Func(Of Boolean))
+        Dim tEnd As Date = Date.Now.AddSeconds(10)
+        Do Until bDone()
+            If Date.Now > tEnd Then Throw New TimeoutException()
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        Loop
+    End Sub
+
+    ''' <summary>
+    ''' Runs the action; each modal dialog it opens first gets bBefore, if given, and is then
+    ''' closed with the result. Their captions are kept in Dialogs.
+    ''' </summary>
+    Public Sub Answer(ByVal oResult As DialogResult, ByVal oAction As Action, Optional ByVal oBefore As Action(Of Form) = Nothing)
+        Dim oTimer As New Timer With {.Interval = 50}
+        AddHandler oTimer.Tick, Sub()
+                                    For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                        If oForm.Modal AndAlso oForm.Visible Then
+                                            Dialogs.Add(oForm.Text)
+                                            If oBefore IsNot Nothing Then oBefore(oForm)
+                                            If oForm.Visible Then oForm.DialogResult = oResult
+                                        End If
+                                    Next
+                                End Sub
+        oTimer.Start()
+        Try
+            oAction()
+        Finally
+            oTimer.Dispose()
+        End Try
+    End Sub
+End Module
