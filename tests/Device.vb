@@ -46,10 +46,22 @@ Public Module Device
 
     ''' <summary>Starts the program as formQuickDial.Main does and waits for the contacts.</summary>
     Public Function Start() As formQuickDial
+        QuickDial.My.MyProject.Forms.formQuickDial = Nothing
         Dim oForm As formQuickDial = QuickDial.My.MyProject.Forms.formQuickDial
         oForm.Show()
         WaitFor(Function() QuickDial.Contacts.Count = File.ReadAllLines(DeviceFile("contacts.txt")).Count(Function(s) s.Contains(vbTab) AndAlso s.Split(vbTab)(1) <> ""))
         Return oForm
+    End Function
+
+    ''' <summary>A tap: the control takes the focus and is clicked.</summary>
+    Public Sub Tap(ByVal oControl As Control)
+        oControl.Focus()
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oControl, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>The screen shown in the client area.</summary>
+    Public Function Screen(Of T)() As T
+        Return QuickDial.My.MyProject.Forms.formQuickDial.PanelClientArea.Controls.OfType(Of T).First()
     End Function
 
     Public Sub WaitFor(ByVal bDone As Func(Of Boolean))
@@ -62,8 +74,8 @@ Public Module Device
     End Sub
 
     ''' <summary>
-    ''' Runs the action; each modal dialog it opens first gets bBefore, if given, and is then
-    ''' closed with the result. Their captions are kept in Dialogs.
+    ''' Runs the action; each modal dialog it opens is closed with the result, or handed to
+    ''' oBefore, which works it as a user would. Their captions are kept in Dialogs.
     ''' </summary>
     Public Sub Answer(ByVal oResult As DialogResult, ByVal oAction As Action, Optional ByVal oBefore As Action(Of Form) = Nothing)
         Dim oTimer As New Timer With {.Interval = 50}
@@ -71,8 +83,7 @@ Public Module Device
                                     For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToList()
                                         If oForm.Modal AndAlso oForm.Visible Then
                                             Dialogs.Add(oForm.Text)
-                                            If oBefore IsNot Nothing Then oBefore(oForm)
-                                            If oForm.Visible Then oForm.DialogResult = oResult
+                                            If oBefore Is Nothing Then oForm.DialogResult = oResult Else oBefore(oForm)
                                         End If
                                     Next
                                 End Sub

@@ -140,6 +140,7 @@ Public Class Contacts
     Favourites.ReIndex()
     Work.ReIndex()
     PictureDial.ReIndex()
+    SpeedDial.ReIndex()
   End Sub
 
 #End Region

@@ -191,6 +191,7 @@ Public Class userControlSettings
             ListBoxShortcuts.Items.Add(i & ". " & m_Shortcut(i - 1).Name)
         Next
         ListBoxShortcuts.SelectedIndex = iSlot
+        ComboBoxProgram.SelectedIndex = -1
     End Sub
 
     Private Sub ComboBoxContactType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxContactType.SelectedIndexChanged
@@ -216,7 +217,8 @@ Public Class userControlSettings
     ''' <summary>
     ''' Gives the chosen slot the program picked from WMLib's Shortcuts.Properties, or empties it.
     ''' </summary>
-    Private Sub ComboBoxProgram_SelectionChangeCommitted(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxProgram.SelectionChangeCommitted
+    Private Sub ComboBoxProgram_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBoxProgram.SelectedIndexChanged
+        If ComboBoxProgram.SelectedIndex < 0 Then Exit Sub
         Dim sProgram As String = ComboBoxProgram.SelectedItem
         Dim sCommandLine As String = ""
         If sProgram <> "" Then
