@@ -23,12 +23,18 @@ Public Module Device
     ''' the given contacts and owner name.
     ''' </summary>
     Public Sub Install(Optional ByVal iPublisher As Integer = 1, Optional ByVal sContacts As String = ContactLines, Optional ByVal sOwner As String = "Jane Smith")
+        ' A quit left by a test that ended the program would end the next dialog at once.
+        Using oForm As New Form
+            Answer(DialogResult.OK, Sub() oForm.ShowDialog())
+        End Using
         Registry.CurrentUser.DeleteSubKeyTree("Software\TalroNix\QuickDial", False)
         If File.Exists(LicenseFile) Then
             File.SetAttributes(LicenseFile, FileAttributes.Normal)
             File.Delete(LicenseFile)
         End If
         If iPublisher > 0 Then Registry.SetValue(Key, "Publisher", iPublisher.ToString)
+        ' As Settings.Load does at start-up, before the licence first reads the publisher's key.
+        Settings.Publisher = iPublisher
         Dim sDir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(sDir)
         Environment.SetEnvironmentVariable("WM_DEVICE_DIR", sDir)
@@ -44,9 +50,17 @@ Public Module Device
         Return Path.Combine(Environment.GetEnvironmentVariable("WM_DEVICE_DIR"), sName)
     End Function
 
-    ''' <summary>Starts the program as formQuickDial.Main does and waits for the contacts.</summary>
+    ''' <summary>
+    ''' Starts the program as formQuickDial.Main does in a new process, with no screens made yet,
+    ''' and waits for the contacts.
+    ''' </summary>
     Public Function Start() As formQuickDial
         QuickDial.My.MyProject.Forms.formQuickDial = Nothing
+        For Each oType As Type In GetType(formQuickDial).Assembly.GetTypes()
+            Dim oField = oType.GetField("panelInstance", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic)
+            If oField IsNot Nothing Then oField.SetValue(Nothing, Nothing)
+        Next
+        UserControl.Close(True)
         Dim oForm As formQuickDial = QuickDial.My.MyProject.Forms.formQuickDial
         oForm.Show()
         WaitFor(Function() QuickDial.Contacts.Count = File.ReadAllLines(DeviceFile("contacts.txt")).Count(Function(s) s.Contains(vbTab) AndAlso s.Split(vbTab)(1) <> ""))
@@ -74,16 +88,21 @@ Public Module Device
     End Sub
 
     ''' <summary>
-    ''' Runs the action; each modal dialog it opens is closed with the result, or handed to
-    ''' oBefore, which works it as a user would. Their captions are kept in Dialogs.
+    ''' Runs the action. Each modal dialog it opens is handed once to oWork, which works it as a
+    ''' user would, when it is a T; any other is closed with the result. Captions go to Dialogs.
     ''' </summary>
-    Public Sub Answer(ByVal oResult As DialogResult, ByVal oAction As Action, Optional ByVal oBefore As Action(Of Form) = Nothing)
+    Public Sub Answer(Of T As Form)(ByVal oResult As DialogResult, ByVal oAction As Action, Optional ByVal oWork As Action(Of T) = Nothing)
+        Dim oSeen As New HashSet(Of Form)
         Dim oTimer As New Timer With {.Interval = 50}
         AddHandler oTimer.Tick, Sub()
                                     For Each oForm As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                        If oForm.Modal AndAlso oForm.Visible Then
+                                        If oForm.Modal AndAlso oForm.Visible AndAlso oSeen.Add(oForm) Then
                                             Dialogs.Add(oForm.Text)
-                                            If oBefore Is Nothing Then oForm.DialogResult = oResult Else oBefore(oForm)
+                                            If oWork IsNot Nothing AndAlso TypeOf oForm Is T Then
+                                                oForm.BeginInvoke(oWork, oForm)
+                                            Else
+                                                oForm.DialogResult = oResult
+                                            End If
                                         End If
                                     Next
                                 End Sub
@@ -93,5 +112,9 @@ Public Module Device
         Finally
             oTimer.Dispose()
         End Try
+    End Sub
+
+    Public Sub Answer(ByVal oResult As DialogResult, ByVal oAction As Action)
+        Answer(Of Form)(oResult, oAction)
     End Sub
 End Module

@@ -9,7 +9,7 @@ tmp="$(mktemp -d)"
 export HOME="$tmp" MONO_REGISTRY_PATH="$tmp/registry" MONO_IOMAP=all WM_DEVICE_DIR="$tmp/device"
 mkdir -p /windows
 status=0
-xvfb-run -a mono "$runner" bin/Debug/net48/Tests.dll -parallel none -noappdomain -xml "$tmp/r.xml" || status=$?
+xvfb-run -a mono "$runner" bin/Debug/net48/Tests.dll -parallel none -noappdomain ${TEST_ARGS:-} -xml "$tmp/r.xml" || status=$?
 python3 - "$tmp/r.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = ET.parse(sys.argv[1]).getroot().find("assembly")

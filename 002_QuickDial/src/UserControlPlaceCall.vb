@@ -216,14 +216,6 @@ Public Class UserControlPlaceCall
             End If
         End If
 
-        If NumberOfPhoneButtonsShowing = 0 Then
-            'No phone numbers at all so just disable the
-            'phone text field and phone dial button
-            LabelPhoneNumber.Text = "No phone numbers"
-            formQuickDial.PictureButtonMenu3.Enabled = False
-            bPhoneButtonEnabled = False
-        End If
-
         If bPhoneSelected = False Then
             'No number has been selected for the call so disable the phone
             'numbers text field and the dial button
@@ -234,6 +226,14 @@ Public Class UserControlPlaceCall
             RefreshButton("HOME")
             RefreshButton("WORK")
             RefreshButton("MOBILE")
+            bPhoneButtonEnabled = False
+        End If
+
+        If NumberOfPhoneButtonsShowing = 0 Then
+            'No phone numbers at all so just disable the
+            'phone text field and phone dial button
+            LabelPhoneNumber.Text = "No phone numbers"
+            formQuickDial.PictureButtonMenu3.Enabled = False
             bPhoneButtonEnabled = False
         End If
     End Sub
@@ -347,9 +347,9 @@ Public Class UserControlPlaceCall
 
     Private Sub PictureButtonName_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureButtonName.Click
         formQuickDial.PictureButtonMenu2.Enabled = True
-        formQuickDial.PictureButtonMenu3.Enabled = True
+        formQuickDial.PictureButtonMenu3.Enabled = SetPhoneButtonState()
 
-        ' Opens the contact's own dialog after menu buttons 2 and 3 are enabled.
+        ' Opens the contact's own dialog after menu buttons 2 and 3 are set.
         sContact.ShowDialog()
     End Sub
 

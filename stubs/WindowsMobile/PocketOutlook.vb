@@ -28,6 +28,8 @@ Namespace Microsoft.WindowsMobile.PocketOutlook
                 For Each sFields As String() In Contact.ReadFile()
                     oList.Add(New Contact(sFields))
                 Next
+                ' The store lists its contacts in FileAs order.
+                oList.Sort(Function(a, b) String.Compare(a.FileAs, b.FileAs, StringComparison.OrdinalIgnoreCase))
                 Return oList
             End Get
         End Property
