@@ -3,6 +3,7 @@
 # temporary HOME (Mono's registry), device folder and licence folder.
 set -e
 cd "$(dirname "$0")"
+dotnet build ../example/Example.vbproj -nologo -v q
 dotnet build Tests.vbproj -nologo -v q
 runner="$(find "${NUGET_PACKAGES:-$HOME/.nuget/packages}/xunit.runner.console/2.9.3/tools/net48" -name xunit.console.exe)"
 tmp="$(mktemp -d)"

@@ -81,8 +81,9 @@ Public Class QuickShapes
                 ' the last pixel; a 100 x 40 control draws columns 0 to 99.
                 g.DrawRectangle(orgPen, 0, 0, Width - 1, Height - 1)
             Case Is = Shapes.Ellipse
-                g.DrawEllipse(orgPen, 0, 0, Width, Height)
+                ' Filled first, as the rectangle is, so the fill does not cover the outline.
                 g.FillEllipse(orfFillBrush, 0, 0, Width, Height)
+                g.DrawEllipse(orgPen, 0, 0, Width, Height)
             Case Is = Shapes.HorizontalLine
                 g.DrawLine(orgPen, 0, 0, Width, 0)
             ' A Shape value outside 1 to 3 leaves only the background.

@@ -63,10 +63,10 @@ Public Class Colours
                 Dim r As Rectangle
                 Dim NewBitmap As Bitmap
                 NewBitmap = New Bitmap(_width, _height)
-                r.Width = 30
-                r.Height = 50
+                r.Width = img.Width
+                r.Height = img.Height
                 g = System.Drawing.Graphics.FromImage(NewBitmap)
-                g.DrawImage(img, 0, 0, r, GraphicsUnit.Pixel)
+                g.DrawImage(img, New Rectangle(0, 0, _width, _height), r, GraphicsUnit.Pixel)
                 Return NewBitmap
             End Function
         End Class
