@@ -222,7 +222,7 @@ Public Class userControlSettings
         Dim sProgram As String = ComboBoxProgram.SelectedItem
         Dim sCommandLine As String = ""
         If sProgram <> "" Then
-            sCommandLine = GetType(TalroNix.WMLib.Shortcuts.Properties).GetNestedType(sProgram).GetProperty("CommandLine").GetValue(Nothing, Nothing)
+            sCommandLine = GetType(TalroNix.WMLib.Shortcuts.Properties).GetNestedType(sProgram).GetProperty("CommandLine").GetValue(Nothing, Nothing) & ""
         End If
         With m_Shortcut(SelectedSlot)
             .Name = sProgram
