@@ -2,15 +2,11 @@ Imports TalroNix.PictureButton
 
 Public Class ControlTests
 
-    Private Shared Sub Raise(ByVal oControl As Control, ByVal sMethod As String, ByVal oArgs As EventArgs)
-        oControl.GetType().GetMethod(sMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {oArgs.GetType()}, Nothing).Invoke(oControl, {oArgs})
-    End Sub
-
     ''' <summary>Paints the control as the screen would, into a bitmap.</summary>
     Private Shared Function Painted(ByVal oControl As Control) As Bitmap
         Dim oBitmap As New Bitmap(oControl.Width, oControl.Height)
         Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(oBitmap)
-            Raise(oControl, "OnPaint", New PaintEventArgs(g, oControl.ClientRectangle))
+            Device.Raise(oControl, "OnPaint", New PaintEventArgs(g, oControl.ClientRectangle))
         End Using
         Return oBitmap
     End Function
@@ -39,10 +35,10 @@ Public Class ControlTests
         Assert.Equal(Color.Blue.ToArgb(), Pixel(Painted(oButton), 5, 5))
         oButton.SelectedState = False
 
-        Raise(oButton, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Device.Raise(oButton, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
         Dim oPressed As Bitmap = Painted(oButton)
         Assert.Equal({Color.White.ToArgb(), Color.Green.ToArgb(), Color.Green.ToArgb()}, {Pixel(oPressed, 2, 2), Pixel(oPressed, 3, 3), Pixel(oPressed, 12, 12)})
-        Raise(oButton, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Device.Raise(oButton, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
 
         oButton.Outline = True
         oButton.OutlineColor = Color.Black
@@ -63,7 +59,7 @@ Public Class ControlTests
 
         Dim iClicks As Integer = 0
         AddHandler oButton.Click, Sub() iClicks += 1
-        Raise(oButton, "OnClick", EventArgs.Empty)
+        Device.Raise(oButton, "OnClick", EventArgs.Empty)
         Assert.Equal(1, iClicks)
     End Sub
 

@@ -67,10 +67,15 @@ Public Module Device
         Return oForm
     End Function
 
+    ''' <summary>Raises an event as the control's own On... method does, e.g. OnPaint.</summary>
+    Public Sub Raise(ByVal oControl As Control, ByVal sMethod As String, ByVal oArgs As EventArgs)
+        oControl.GetType().GetMethod(sMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {oArgs.GetType()}, Nothing).Invoke(oControl, {oArgs})
+    End Sub
+
     ''' <summary>A tap: the control takes the focus and is clicked.</summary>
     Public Sub Tap(ByVal oControl As Control)
         oControl.Focus()
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oControl, {EventArgs.Empty})
+        Raise(oControl, "OnClick", EventArgs.Empty)
     End Sub
 
     ''' <summary>The screen shown in the client area.</summary>

@@ -37,7 +37,7 @@ Public Class PopupTests
         Device.Install()
         Dim oForm As formQuickDial = Device.Start()
         Dim oArgs As New HelpEventArgs(Point.Empty)
-        Device.Answer(DialogResult.OK, Sub() GetType(Control).GetMethod("OnHelpRequested", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(oForm, {oArgs}))
+        Device.Answer(DialogResult.OK, Sub() Device.Raise(oForm, "OnHelpRequested", oArgs))
         Assert.True(oForm.Visible)
         Assert.IsType(Of userControlMainMenu)(oForm.PanelClientArea.Controls(0))
         oForm.Close()
