@@ -72,9 +72,18 @@ Public Module Device
         oControl.GetType().GetMethod(sMethod, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {oArgs.GetType()}, Nothing).Invoke(oControl, {oArgs})
     End Sub
 
-    ''' <summary>A tap: the control takes the focus and is clicked.</summary>
+    ''' <summary>
+    ''' A tap as a click gives it: a PictureButton takes the focus in its own OnMouseDown, any other
+    ''' control through Select(); then the click.
+    ''' </summary>
     Public Sub Tap(ByVal oControl As Control)
-        oControl.Focus()
+        Dim oMouse As New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)
+        If TypeOf oControl Is TalroNix.PictureButton.PictureButton Then
+            Raise(oControl, "OnMouseDown", oMouse)
+            Raise(oControl, "OnMouseUp", oMouse)
+        Else
+            oControl.Select()
+        End If
         Raise(oControl, "OnClick", EventArgs.Empty)
     End Sub
 

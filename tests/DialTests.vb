@@ -7,7 +7,8 @@ Public Class DialTests
     Public Sub TheKeypadTypesDeletesClearsAndDialsTheNumber()
         Device.Install()
         Dim oForm As formQuickDial = Device.Start()
-        userControlPopupMenu.Keypad()
+        Device.Tap(oForm.PictureButtonMenu1)
+        Device.Tap(Device.Screen(Of userControlPopupMenu)().Option6)
         Dim oKeypad As userControlKeypad = Device.Screen(Of userControlKeypad)()
         Assert.False(oKeypad.ButtonDelete.Enabled)
         Assert.False(oForm.PictureButtonMenu3.Enabled)
@@ -25,7 +26,7 @@ Public Class DialTests
         Assert.False(oForm.PictureButtonMenu3.Enabled)
         Device.Tap(oKeypad.Button9)
         Device.Tap(oKeypad.Button8)
-        ApplicationButton.Button3_Click()
+        Device.Tap(oForm.PictureButtonMenu3)
         Assert.Equal({"98"}, File.ReadAllLines(Device.DeviceFile("calls.txt")))
         oForm.Close()
     End Sub
@@ -42,7 +43,7 @@ Public Class DialTests
         Device.Tap(oScreen.PictureButton2)
         Assert.True(oScreen.PictureButton2.SelectedState)
         Assert.True(oForm.PictureButtonMenu3.Enabled)
-        ApplicationButton.Button3_Click()
+        Device.Tap(oForm.PictureButtonMenu3)
         Assert.Equal("Davies, Dana", Device.Screen(Of UserControlPlaceCall)().PictureButtonName.Text)
         Settings.DisplayNames = False
         userControlPopupMenu.PictureDial()

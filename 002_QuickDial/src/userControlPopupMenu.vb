@@ -288,6 +288,8 @@ Public Class userControlPopupMenu
             UserControl.Close(bCloseButtonBar)
 
             formQuickDial.PanelClientArea.Controls.Remove(panelInstance)
+            ' The removed option held the focus; the form takes it back so the next screen's keys can take it.
+            formQuickDial.Focus()
             formQuickDial.PictureButtonMenu1.SelectedState = False
 
             Dim subDelegrate As delegatePopupClickEvent = DirectCast(objPopupMenuOption.SubDelegate, delegatePopupClickEvent)
