@@ -63,6 +63,7 @@ Public Class CallTests
         Assert.False(oForm.PictureButtonMenu1.Enabled)
         Device.Tap(oCall.PictureButtonContactPicture)
         Assert.Equal(DockStyle.None, oCall.PictureButtonContactPicture.Dock)
+        Assert.Equal(oCall.PictureButtonContactPicture.Size, oCall.PictureButtonContactPicture.ClientSize)
         Assert.True(oForm.PictureButtonMenu3.Enabled)
 
         oCall = OpenCall(4)

@@ -334,14 +334,17 @@ Public Class UserControlPlaceCall
 
     ''' <summary>
     ''' This has no effect when the picture is not docked, so calling it again changes nothing.
+    ''' The bounds are set while the picture is still docked, so undocking really resizes it.
     ''' </summary>
     Private Shared Sub ResetPictureSize()
         If GetInstance().PictureButtonContactPicture.Dock <> DockStyle.None Then
-            GetInstance().PictureButtonContactPicture.Dock = DockStyle.None
+            GetInstance().SuspendLayout()
             GetInstance().PictureButtonContactPicture.Left = iContactPictureX
             GetInstance().PictureButtonContactPicture.Top = iContactPictureY
             GetInstance().PictureButtonContactPicture.Width = iContactPictureW
             GetInstance().PictureButtonContactPicture.Height = iContactPictureH
+            GetInstance().PictureButtonContactPicture.Dock = DockStyle.None
+            GetInstance().ResumeLayout()
         End If
     End Sub
 
