@@ -49,6 +49,11 @@ Public Class CallTests
         Assert.True(oCall.PictureButtonHome.Enabled AndAlso oCall.PictureButtonWork.Enabled AndAlso oCall.PictureButtonMobile.Enabled)
         Assert.Equal("No phone selected", oCall.LabelPhoneNumber.Text)
         Assert.False(oForm.PictureButtonMenu3.Enabled)
+        ' Opening and closing the popup leaves the dial key off while no number is chosen.
+        ApplicationButton.Button1_Click()
+        ApplicationButton.Button1_Click()
+        Assert.False(oForm.PictureButtonMenu3.Enabled)
+        Dim oNormal As Size = oCall.PictureButtonContactPicture.Size
         Device.Answer(DialogResult.OK, Sub() Device.Tap(oCall.PictureButtonName))
         Assert.Equal({"Adams, Anna"}, Device.Dialogs)
         Assert.False(oForm.PictureButtonMenu3.Enabled)
@@ -65,6 +70,11 @@ Public Class CallTests
         Assert.Equal(DockStyle.None, oCall.PictureButtonContactPicture.Dock)
         Assert.Equal(oCall.PictureButtonContactPicture.Size, oCall.PictureButtonContactPicture.ClientSize)
         Assert.True(oForm.PictureButtonMenu3.Enabled)
+        ' A picture left enlarged is back to its own size when the screen is shown again.
+        Device.Tap(oCall.PictureButtonContactPicture)
+        oCall = OpenCall(1)
+        Assert.Equal(DockStyle.None, oCall.PictureButtonContactPicture.Dock)
+        Assert.Equal(oNormal, oCall.PictureButtonContactPicture.Size)
 
         oCall = OpenCall(4)
         Assert.Equal("No phone numbers", oCall.LabelPhoneNumber.Text)
@@ -77,6 +87,12 @@ Public Class CallTests
         Assert.Equal(16, oCall.PictureButtonContactPicture.Image.Width)
         Device.Tap(oCall.PictureButtonHome)
         Assert.Equal("0101 444444", oCall.LabelPhoneNumber.Text)
+        Assert.False(oForm.PictureButtonMenu3.Enabled)
+        ' Restoring an enlarged picture keeps the dial key off while the phone is in use.
+        oCall = OpenCall(1)
+        Device.Tap(oCall.PictureButtonMobile)
+        Device.Tap(oCall.PictureButtonContactPicture)
+        Device.Tap(oCall.PictureButtonContactPicture)
         Assert.False(oForm.PictureButtonMenu3.Enabled)
         oForm.Close()
     End Sub

@@ -40,11 +40,25 @@ Public Class DialTests
         Assert.Equal({"Anna", "Dana", ""}, {oScreen.PictureButton1.Text, oScreen.PictureButton2.Text, oScreen.PictureButton3.Text})
         Assert.NotNull(oScreen.PictureButton2.Image)
         Assert.Null(oScreen.PictureButton3.Image)
+        ' No picture chosen yet, or a blank one tapped: the call key stays off.
+        Assert.False(oForm.PictureButtonMenu3.Enabled)
+        Device.Tap(oScreen.PictureButton3)
+        Assert.False(oScreen.PictureButton3.SelectedState OrElse oForm.PictureButtonMenu3.Enabled)
         Device.Tap(oScreen.PictureButton2)
         Assert.True(oScreen.PictureButton2.SelectedState)
         Assert.True(oForm.PictureButtonMenu3.Enabled)
         Device.Tap(oForm.PictureButtonMenu3)
         Assert.Equal("Davies, Dana", Device.Screen(Of UserControlPlaceCall)().PictureButtonName.Text)
+        ' Dana leaves Picture Dial in Settings: her blank button is no longer selected.
+        userControlPopupMenu.EditSettings()
+        Dim oSettings As userControlSettings = Device.Screen(Of userControlSettings)()
+        oSettings.TabControlSettings.SelectedTab = oSettings.TabPageGroups
+        oSettings.ComboBoxContactType.SelectedIndex = userControlSettings.ContactTypes.PictureDial
+        oSettings.ListBoxGroup.SelectedIndex = 1
+        oSettings.ButtonRemove.PerformClick()
+        ApplicationButton.Button3_Click()
+        userControlPopupMenu.PictureDial()
+        Assert.False(oScreen.PictureButton2.SelectedState OrElse oForm.PictureButtonMenu3.Enabled)
         Settings.DisplayNames = False
         userControlPopupMenu.PictureDial()
         Assert.Equal("", oScreen.PictureButton1.Text)

@@ -51,6 +51,17 @@ Public Class SearchTests
         Assert.False(oForm.PictureButtonMenu3.Enabled)
         Assert.False(Device.Screen(Of UserControlSelectContact)().PictureButtonDown.Enabled)
         oForm.Close()
+
+        ' With no favourites at all, the whole list is empty and no error is shown.
+        Device.Install(sContacts:=Device.ContactLines.Replace("Favourites", "Family"))
+        oForm = Device.Start()
+        Device.Tap(oForm.PictureButtonMenu1)
+        Device.Tap(Device.Screen(Of userControlPopupMenu)().Option2)
+        Device.Tap(Device.Screen(Of userControlKeyboard)().ButtonClear)
+        Device.Answer(DialogResult.OK, Sub() Device.Tap(oForm.PictureButtonMenu3))
+        Assert.Empty(Device.Dialogs)
+        Assert.Empty(Listed())
+        oForm.Close()
     End Sub
 
     <Fact>

@@ -66,4 +66,30 @@ Public Class SettingsTests
         Assert.Equal("Diary", Device.Screen(Of userControlShortcuts)().PictureButtonApp1.Text)
         oForm.Close()
     End Sub
+
+    <Fact>
+    Public Sub ContactsReadLaterCanBeAddedAndAnEmptyCategoryListGetsJustTheNewOne()
+        Device.Install()
+        Dim oForm As formQuickDial = Device.Start()
+        userControlPopupMenu.EditSettings()
+        Device.Screen(Of userControlSettings)().TabControlSettings.SelectedTab = Device.Screen(Of userControlSettings)().TabPageGroups
+        Device.Answer(DialogResult.Cancel, Sub() Device.Screen(Of userControlSettings)().ButtonAdd.PerformClick())
+        Assert.Single(Device.Dialogs)
+        oForm.Close()
+        Device.Install(sContacts:=Device.ContactLines & "7	Evans, Eve	Eve	Evans						" & vbLf &
+                       "8	Fox, Fay	Fay	Fox						" & vbLf & "9	Green, Gil	Gil	Green						" & vbLf &
+                       "10	Hill, Hal	Hal	Hill						" & vbLf)
+        oForm = Device.Start()
+        userControlPopupMenu.EditSettings()
+        Device.Screen(Of userControlSettings)().TabControlSettings.SelectedTab = Device.Screen(Of userControlSettings)().TabPageGroups
+        ' Favourites: the rows not yet in it are the four other contacts and the four new ones.
+        Device.Answer(DialogResult.Cancel, Sub() Device.Screen(Of userControlSettings)().ButtonAdd.PerformClick(),
+                      Sub(oDialog As formAddContactToCategory)
+                          oDialog.ListBoxContacts.SelectedIndex = oDialog.ListBoxContacts.Items.IndexOf("Green, Gil")
+                          oDialog.ButtonAdd.PerformClick()
+                      End Sub)
+        ApplicationButton.Button3_Click()
+        Assert.Equal("Favourites", File.ReadAllLines(Device.DeviceFile("contacts.txt"))(8).Split(vbTab)(5))
+        oForm.Close()
+    End Sub
 End Class

@@ -137,10 +137,11 @@ Public Class ApplicationButton
     Public Shared Sub Button1_Click()
         If Settings.MenuClicks = True Then MenuClick()
         If UserControl.Current = UserControl.Control.PopupMenu Then
-            UserControl.Close()
-            ' Closing re-enables only buttons 1 and 3. Button 2 keeps whatever state it was given.
+            ' Buttons 1 and 3 are re-enabled before closing, so the screen shown again by Close
+            ' sets all three buttons as it needs them.
             formQuickDial.PictureButtonMenu1.Enabled = True
             formQuickDial.PictureButtonMenu3.Enabled = True
+            UserControl.Close()
         Else
             ' Buttons 2 and 3 are disabled while the popup is open.
             formQuickDial.PictureButtonMenu2.Enabled = False
@@ -165,6 +166,7 @@ Public Class ApplicationButton
                 End If
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "TalroNix QuickDial", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
@@ -179,6 +181,7 @@ Public Class ApplicationButton
                 UserControl.Open(AppButton(2).UserControl)
             End If
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "TalroNix QuickDial", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 

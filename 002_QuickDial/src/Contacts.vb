@@ -324,6 +324,16 @@ Public Class Contacts
     cThis = New ContactRecord
     m_Position = 0
 
+    ' An empty list has no entry at position 0 for GetNextContact to read, so nothing is listed.
+    Select Case Phone.SearchType
+      Case Phone.SearchTypes.SearchAll
+        If m_Contact.Count = 0 Then Exit Sub
+      Case Phone.SearchTypes.Favourites
+        If Favourites.Count = 0 Then Exit Sub
+      Case Phone.SearchTypes.Work
+        If Work.Count = 0 Then Exit Sub
+    End Select
+
     ' Cases are tested in order. An empty string is caught first, so the Substring calls below
     ' never see it.
     Select Case True
@@ -616,6 +626,9 @@ Public Class Contacts
       sThis = OutlookCategories.Substring(0, iPos).Trim
 
       OutlookCategories = OutlookCategories.Substring(iPos + 1)
+
+      ' An empty entry, such as the one an empty categories string gives, is not kept
+      If sThis = "" Then Continue While
 
       If QuickDialContact.CategoryUpdateStatus = CategoryUpdateStatus.Remove Then
         If sThis = QuickDialCategory Then

@@ -163,7 +163,9 @@ Public Class UserControlPlaceCall
             panelInstance.PictureButtonContactPicture.Image = My.Resources.imgSilhouette_Contact
         End If
         ' These are the bounds that ResetPictureSize restores after the picture has been docked to
-        ' fill the panel.
+        ' fill the panel. A picture left enlarged on the reused panel is restored first, so they
+        ' are its normal bounds.
+        ResetPictureSize()
         iContactPictureX = PictureButtonContactPicture.Left
         iContactPictureY = PictureButtonContactPicture.Top
         iContactPictureW = PictureButtonContactPicture.Width
@@ -314,8 +316,8 @@ Public Class UserControlPlaceCall
         If (sContact.Picture IsNot Nothing) Then
 
             ' The picture toggles between its own bounds and filling the panel. While it fills the
-            ' panel, menu buttons 1 to 3 are disabled. On restore, Menu3 takes bPhoneButtonEnabled
-            ' again without checking whether the phone is in use.
+            ' panel, menu buttons 1 to 3 are disabled. On restore, Menu3 is enabled only when a
+            ' number is selected and the phone is free.
             Select Case PictureButtonContactPicture.Dock
                 Case DockStyle.None
                     PictureButtonContactPicture.Dock = DockStyle.Fill
@@ -327,7 +329,7 @@ Public Class UserControlPlaceCall
                     ResetPictureSize()
                     formQuickDial.PictureButtonMenu1.Enabled = True
                     formQuickDial.PictureButtonMenu2.Enabled = True
-                    formQuickDial.PictureButtonMenu3.Enabled = bPhoneButtonEnabled
+                    formQuickDial.PictureButtonMenu3.Enabled = SetPhoneButtonState()
             End Select
         End If
     End Sub

@@ -107,12 +107,12 @@ Public Class UserControlSelectContact
         If bReadContacts Then
             panelInstance.ListBoxContacts.Items.Clear()
             sListbox.Clear()
-            ' Any error from FindContacts is ignored. The list keeps whatever was added before the
+            ' An error from FindContacts is shown. The list keeps whatever was added before the
             ' failure.
             Try
                 Contacts.FindContacts()
             Catch err As Exception
-
+                MessageBox.Show(err.Message, "TalroNix QuickDial", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
             End Try
         End If
 

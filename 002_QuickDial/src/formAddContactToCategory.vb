@@ -7,8 +7,8 @@ Option Strict On
 Public Class formAddContactToCategory
 
     ''' <summary>
-    ''' Maps a list box row to its position in Contacts. It is sized from Contacts.Count when the
-    ''' shared field is first set, which gives Count + 1 slots.
+    ''' Maps a list box row to its position in Contacts. It is sized again from Contacts.Count on
+    ''' each load, which gives Count + 1 slots, so contacts read after the first use fit.
     ''' </summary>
     Private Shared iIndex(Contacts.Count) As Int32
 
@@ -31,6 +31,7 @@ Public Class formAddContactToCategory
         End Select
 
         ListBoxContacts.Items.Clear()
+        ReDim iIndex(Contacts.Count)
         For iCount = 1 To Contacts.Count
             With Contacts.Contact(iCount - 1)
                 Select Case userControlSettings.ContactType

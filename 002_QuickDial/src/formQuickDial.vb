@@ -51,6 +51,7 @@ Public Class formQuickDial
     userControlPopupMenu.SetupPopupMenu()
 
     Dim os As New OutlookSession
+    os.Dispose()
 
   End Sub
 

@@ -6,7 +6,7 @@ Public Class userControlPictureDial
     Private Shared panelInstance As userControlPictureDial
     ''' <summary>
     ''' Holds the highlighted button number, 1 to 9, where 0 means none. It is shared, so it
-    ''' outlives each Display call.
+    ''' outlives each Display call while that button still shows a contact.
     ''' </summary>
     Private Shared iCurrentSelection As Integer = 0
 
@@ -55,6 +55,8 @@ Public Class userControlPictureDial
             .SubDelegate = Nothing
             .Enabled = True
         End With
+        ' A selection past the contacts shown now is dropped, so no blank button stays highlighted.
+        If iCurrentSelection > PictureDial.Count Then iCurrentSelection = 0
         With ApplicationButton.AppButton(2)
             .Name = "FIND"
             .UserControl = Nothing
@@ -62,13 +64,15 @@ Public Class userControlPictureDial
             ' With UserControl set to Nothing, this key runs ContactSelected instead of opening
             ' another screen.
             .SubDelegate = AddressOf ContactSelected
-            .Enabled = True
+            ' Enabled only while a picture is selected; SelectContact enables it on a tap.
+            .Enabled = iCurrentSelection <> 0
         End With
 
         ApplicationButton.Setup()
 
-        ' The panel is shared and reused, so all nine buttons are blanked first. Otherwise a slot
-        ' past Count would keep the picture and name from an earlier Display.
+        ' The panel is shared and reused, so all nine buttons are blanked first, and only the
+        ' selected one stays highlighted. Otherwise a slot past Count would keep the picture and
+        ' name from an earlier Display.
         For i = 1 To 9
             ' Controls(i - 1) relies on the designer adding PictureButton1 to PictureButton9 in
             ' order, so index 0 is PictureButton1. Reordering those Controls.Add calls would put
@@ -76,6 +80,7 @@ Public Class userControlPictureDial
             bt = CType(panelInstance.Controls(i - 1), TalroNix.PictureButton.PictureButton)
             bt.Text = Nothing
             bt.Image = Nothing
+            bt.SelectedState = (i = iCurrentSelection)
         Next
         ' PictureDial.Count must be at most 9, because there are only nine buttons to index.
         For i = 1 To PictureDial.Count
@@ -162,6 +167,8 @@ Public Class userControlPictureDial
     ''' no case and only the new button changes.
     ''' </summary>
     Private Sub SelectContact(ByVal iNewSelection As Object)
+        ' A blank button past the contacts shown cannot be selected.
+        If CType(iNewSelection, Integer) > PictureDial.Count Then Exit Sub
         'what is currently selected?
         Select Case iCurrentSelection
             Case 1

@@ -236,7 +236,7 @@ Public Class userControlPopupMenu
         End If
 
         ' The sender is not used. The focused button identifies the click. If no option has focus,
-        ' iOption stays -1, Item(-1) throws, and the catch below drops the click silently.
+        ' iOption stays -1, Item(-1) throws, and the catch below shows the error.
         Select Case True
             Case Option1.Focused
                 iOption = 0
@@ -293,10 +293,10 @@ Public Class userControlPopupMenu
             formQuickDial.PictureButtonMenu1.SelectedState = False
 
             Dim subDelegrate As delegatePopupClickEvent = DirectCast(objPopupMenuOption.SubDelegate, delegatePopupClickEvent)
-            ' Exceptions thrown by the chosen action are also swallowed by the catch below.
+            ' Exceptions thrown by the chosen action are also shown by the catch below.
             subDelegrate()
         Catch ex As Exception
-            ' Do nothing
+            MessageBox.Show(ex.Message, "TalroNix QuickDial", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
