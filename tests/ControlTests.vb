@@ -39,6 +39,9 @@ Public Class ControlTests
         Dim oPressed As Bitmap = Painted(oButton)
         Assert.Equal({Color.White.ToArgb(), Color.Green.ToArgb(), Color.Green.ToArgb()}, {Pixel(oPressed, 2, 2), Pixel(oPressed, 3, 3), Pixel(oPressed, 12, 12)})
         Device.Raise(oButton, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        ' A pointer passing over with no button held does not press it.
+        Device.Raise(oButton, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
+        Assert.Equal(Color.Green.ToArgb(), Pixel(Painted(oButton), 2, 2))
 
         oButton.Outline = True
         oButton.OutlineColor = Color.Black
@@ -61,6 +64,27 @@ Public Class ControlTests
         AddHandler oButton.Click, Sub() iClicks += 1
         Device.Raise(oButton, "OnClick", EventArgs.Empty)
         Assert.Equal(1, iClicks)
+    End Sub
+
+    <Fact>
+    Public Sub PictureButtonDrawsItsBackgroundsAnImagelessLinkAndFitsATallImage()
+        Dim oButton As New PictureButton With {.Size = New Size(20, 40), .BackColor = Color.White,
+            .BackgroundImage = Square(Color.Yellow), .BackgroundImageWhenPressed = Square(Color.Blue), .LinkedControl = New PictureBox}
+        Assert.Equal(Color.Yellow.ToArgb(), Pixel(Painted(oButton), 10, 20))
+        Device.Raise(oButton, "OnMouseDown", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+        Assert.Equal(Color.Blue.ToArgb(), Pixel(Painted(oButton), 10, 20))
+        Device.Raise(oButton, "OnMouseUp", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0))
+
+        ' A 30 x 200 image in the 20 x 40 button is scaled to 6 x 40 and centred.
+        Dim oTall As New Bitmap(30, 200)
+        Using g As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(oTall)
+            g.Clear(Color.Green)
+        End Using
+        oButton.BackgroundImage = Nothing
+        oButton.ImageAlign = PictureButton.ImageAlignment.Fit
+        oButton.Image = oTall
+        Dim oFitted As Bitmap = Painted(oButton)
+        Assert.Equal({Color.White.ToArgb(), Color.Green.ToArgb(), Color.Green.ToArgb()}, {Pixel(oFitted, 2, 20), Pixel(oFitted, 10, 20), Pixel(oFitted, 10, 38)})
     End Sub
 
     <Fact>

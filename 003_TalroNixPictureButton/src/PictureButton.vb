@@ -61,8 +61,8 @@ Public Class PictureButton
     Private m_IconAlign As IconAlignment = IconAlignment.MiddleCentre
 
 	Private m_bmpOffscreen As Bitmap = Nothing
-    Private m_BackgroundImage As Bitmap = Nothing
-    Private m_BackgroundImageWhenPressed As Bitmap = Nothing
+    Private m_BackgroundImage As Image = Nothing
+    Private m_BackgroundImageWhenPressed As Image = Nothing
     
     Private m_SelectedState As Boolean = False
 	Private m_ImagePressedOffsetX As Integer = 2
@@ -173,7 +173,6 @@ Public Class PictureButton
             Return m_BackgroundImage
         End Get
         Set(ByVal value As Image)
-            ' The field is typed Bitmap, so the value must be a Bitmap or Nothing.
             m_BackgroundImage = value
         End Set
     End Property
@@ -605,7 +604,14 @@ Public Class PictureButton
 
         End Select
 
-        If LinkedControl IsNot Nothing Then
+        ' A background image is stretched over the colour; the pressed one wins while pushed.
+        If bPushed And m_BackgroundImageWhenPressed IsNot Nothing Then
+            g.DrawImage(m_BackgroundImageWhenPressed, 0, 0, Width, Height)
+        ElseIf m_BackgroundImage IsNot Nothing Then
+            g.DrawImage(m_BackgroundImage, 0, 0, Width, Height)
+        End If
+
+        If LinkedControl IsNot Nothing AndAlso LinkedControl.Image IsNot Nothing Then
             imgControl = LinkedControl.Image
             Select Case LinkedControl.SizeMode
                 Case PictureBoxSizeMode.Normal
@@ -621,7 +627,8 @@ Public Class PictureButton
             ' In this DrawImage overload rectSource is the destination and the next four numbers
             ' pick the source region: the linked picture area lying under this button. Left and
             ' Top are parent coordinates, so the region lines up only when both controls share a
-            ' parent. LinkedControl.Image must be set, because DrawImage does not accept Nothing.
+            ' parent. A linked control without an image draws nothing, as DrawImage does not accept
+            ' Nothing.
             g.DrawImage(imgControl, rectSource, Left - LinkedControl.Left, Top - LinkedControl.Top, Width, Height, GraphicsUnit.Pixel, ia)
         End If
 
@@ -717,13 +724,15 @@ Public Class PictureButton
 
                         Select Case True
                             Case Pen_Height > ph And Pen_Width > pw
-                                If ph > pw Then
+                                ' The side that overflows its area the most is clamped, so the
+                                ' other side fits too.
+                                If Pen_Width / pw > Pen_Height / ph Then
                                     Pen_Width = pw
                                     Pen_Height = Pen_Width * ratio
-                                ElseIf pw > ph Then
+                                ElseIf Pen_Height / ph > Pen_Width / pw Then
                                     Pen_Height = ph
                                     Pen_Width = Pen_Height / ratio
-                                ElseIf pw = ph Then
+                                Else
                                     Pen_Width = pw
                                     Pen_Height = ph
                                 End If
@@ -988,23 +997,33 @@ Public Class PictureButton
 
         g.Dispose()
         m_bmpOffscreen.Dispose()
+        ' The brushes, font, pen and attributes made for this paint are released with it.
+        ia.Dispose()
+        BackBrush.Dispose()
+        bshText.Dispose()
+        bshTextSelected.Dispose()
+        bshTextPushed.Dispose()
+        If pen IsNot Nothing Then pen.Dispose()
+        If fnt IsNot Nothing Then fnt.Dispose()
         ResumeLayout()
     End Sub
 
 	''' <summary>
-	''' The base method is not called, so the MouseDown event is not raised for subscribers. Focus
-	''' is taken so the control holds keyboard focus while pressed.
+	''' The base method raises the MouseDown event for subscribers. Focus is taken so the control
+	''' holds keyboard focus while pressed.
 	''' </summary>
 	Protected Overrides Sub OnMouseDown(e As System.Windows.Forms.MouseEventArgs)
+		MyBase.OnMouseDown(e)
 		bPushed = True
 		Me.Focus()
 		Invalidate()
     End Sub
 
 	''' <summary>
-	''' The base method is not called, so the MouseUp event is not raised.
+	''' The base method raises the MouseUp event.
 	''' </summary>
 	Protected Overrides Sub OnMouseUp(e As System.Windows.Forms.MouseEventArgs)
+		MyBase.OnMouseUp(e)
 		bPushed = False
 		Invalidate()
     End Sub
@@ -1028,12 +1047,12 @@ Public Class PictureButton
     End Sub
 
 	''' <summary>
-	''' The pressed state here follows the pointer position alone; e.Button is not checked. Any move
-	''' inside the bounds, edges included, counts as pushed and repaints.
+	''' The pressed state follows the pointer while a button is held. Any such move inside the
+	''' bounds, edges included, counts as pushed and repaints; a move with no button held does not.
 	''' </summary>
 	Protected Overrides Sub OnMouseMove(e As System.Windows.Forms.MouseEventArgs)
         Select Case True
-            Case e.X >= 0 And e.X <= Width And e.Y >= 0 And e.Y <= Height
+            Case e.Button <> MouseButtons.None And e.X >= 0 And e.X <= Width And e.Y >= 0 And e.Y <= Height
                 bPushed = True
                 Invalidate()
 
