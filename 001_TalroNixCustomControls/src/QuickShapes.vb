@@ -72,6 +72,7 @@ Public Class QuickShapes
         ' Clearing first lets the corners outside the ellipse, or the area under the line, show
         ' BackColor.
         g.Clear(Me.BackColor)
+        orgPen.Dispose()
         orgPen = New Pen(m_PenColor)
         rect = New Rectangle(Left, Top, Width, Height)
         Select Case m_Shape
@@ -81,9 +82,10 @@ Public Class QuickShapes
                 ' the last pixel; a 100 x 40 control draws columns 0 to 99.
                 g.DrawRectangle(orgPen, 0, 0, Width - 1, Height - 1)
             Case Is = Shapes.Ellipse
-                ' Filled first, as the rectangle is, so the fill does not cover the outline.
+                ' Filled first, as the rectangle is, so the fill does not cover the outline, which
+                ' stays on the last pixel as the rectangle's does.
                 g.FillEllipse(orfFillBrush, 0, 0, Width, Height)
-                g.DrawEllipse(orgPen, 0, 0, Width, Height)
+                g.DrawEllipse(orgPen, 0, 0, Width - 1, Height - 1)
             Case Is = Shapes.HorizontalLine
                 g.DrawLine(orgPen, 0, 0, Width, 0)
             ' A Shape value outside 1 to 3 leaves only the background.
@@ -92,8 +94,15 @@ Public Class QuickShapes
 
         pe.Graphics.DrawImage(m_bmpOffscreen, 0, 0)
         g.Dispose()
-        ' The bitmap is built anew on every paint, so it is released once copied.
+        ' The bitmap is built anew on every paint, so it is released once copied, as are the pen,
+        ' brushes and attributes.
         m_bmpOffscreen.Dispose()
+        orgPen.Dispose()
+        orfFillBrush.Dispose()
+        imgAttr.Dispose()
+        textFor.Dispose()
+        ' The base method raises the Paint event for subscribers.
+        MyBase.OnPaint(pe)
     End Sub
 
 End Class

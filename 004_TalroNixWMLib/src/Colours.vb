@@ -67,6 +67,7 @@ Public Class Colours
                 r.Height = img.Height
                 g = System.Drawing.Graphics.FromImage(NewBitmap)
                 g.DrawImage(img, New Rectangle(0, 0, _width, _height), r, GraphicsUnit.Pixel)
+                g.Dispose()
                 Return NewBitmap
             End Function
         End Class
@@ -421,6 +422,8 @@ NextPixel:
                 If Not g Is Nothing Then
                     CType(g, IDisposable).Dispose()
                 End If
+                ' The bitmap read only for its size is released too, which also frees the file.
+                source_clrImage.Dispose()
             End Try
 
             Return dest_bmpImage

@@ -7,7 +7,10 @@ Public Class Graphics
         ''' Nothing and returns Nothing.
         ''' </summary>
         Public Shared Function ExtractIconAsBitmap(ByVal sFile As String, ByVal bLarge As Boolean) As System.Drawing.Bitmap
-            Return ConvertIconToBitmap(ExtractIcon(sFile, bLarge, 0))
+            ' The extracted icon is released once it is copied into the bitmap.
+            Using ico As System.Drawing.Icon = ExtractIcon(sFile, bLarge, 0)
+                Return ConvertIconToBitmap(ico)
+            End Using
         End Function
         Public Shared Function ExtractIcon(ByVal sFile As String, ByVal bLarge As Boolean, Optional ByVal iIndex As Integer = 0) As System.Drawing.Icon
             Dim X As Integer = 0
