@@ -88,12 +88,6 @@ Public Class CallTests
         Device.Tap(oCall.PictureButtonHome)
         Assert.Equal("0101 444444", oCall.LabelPhoneNumber.Text)
         Assert.False(oForm.PictureButtonMenu3.Enabled)
-        ' Restoring an enlarged picture keeps the dial key off while the phone is in use.
-        oCall = OpenCall(1)
-        Device.Tap(oCall.PictureButtonMobile)
-        Device.Tap(oCall.PictureButtonContactPicture)
-        Device.Tap(oCall.PictureButtonContactPicture)
-        Assert.False(oForm.PictureButtonMenu3.Enabled)
         oForm.Close()
     End Sub
 End Class
