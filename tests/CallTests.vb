@@ -3,13 +3,9 @@ Imports QuickDial
 <Collection("QuickDial")>
 Public Class CallTests
 
-    Private Const MoreContacts As String =
-        "7	Evans, Eve	Eve	Evans						" & vbLf & "8	Fox, Fay	Fay	Fox						" & vbLf &
-        "9	Green, Gil	Gil	Green						" & vbLf & "10	Hill, Hal	Hal	Hill						" & vbLf
-
     <Fact>
     Public Sub TheListShowsNamesAsSetAndMovesByFiveOrOneWithinItsEnds()
-        Device.Install(sContacts:=Device.ContactLines & MoreContacts)
+        Device.Install(sContacts:=Device.ContactLines & Device.MoreContacts)
         Microsoft.Win32.Registry.SetValue(Device.Key & "\Config", "ShowNamesAs", "1")
         Microsoft.Win32.Registry.SetValue(Device.Key & "\Config", "SingleScroll", "FALSE")
         Dim oForm As formQuickDial = Device.Start()

@@ -17,6 +17,10 @@ Public Module Device
         "4	Carter, Carl	Carl	Carter						" & vbLf &
         "5	Davies, Dana	Dana	Davies		Favourites, PictureDial			07700 900005	anna.png" & vbLf &
         "6	_Helpdesk			Acme	Work		0101 999999		" & vbLf
+    ''' <summary>Four more contacts, with no categories, numbers or pictures.</summary>
+    Public Const MoreContacts As String =
+        "7	Evans, Eve	Eve	Evans						" & vbLf & "8	Fox, Fay	Fay	Fox						" & vbLf &
+        "9	Green, Gil	Gil	Green						" & vbLf & "10	Hill, Hal	Hal	Hill						" & vbLf
 
     ''' <summary>
     ''' A fresh install: no settings or licence yet, the given publisher, a new device folder with

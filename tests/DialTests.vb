@@ -50,9 +50,7 @@ Public Class DialTests
         Device.Tap(oForm.PictureButtonMenu3)
         Assert.Equal("Davies, Dana", Device.Screen(Of UserControlPlaceCall)().PictureButtonName.Text)
         ' Dana leaves Picture Dial in Settings: her blank button is no longer selected.
-        userControlPopupMenu.EditSettings()
-        Dim oSettings As userControlSettings = Device.Screen(Of userControlSettings)()
-        oSettings.TabControlSettings.SelectedTab = oSettings.TabPageGroups
+        Dim oSettings As userControlSettings = SettingsTests.OpenGroups()
         oSettings.ComboBoxContactType.SelectedIndex = userControlSettings.ContactTypes.PictureDial
         oSettings.ListBoxGroup.SelectedIndex = 1
         oSettings.ButtonRemove.PerformClick()

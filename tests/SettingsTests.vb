@@ -67,23 +67,27 @@ Public Class SettingsTests
         oForm.Close()
     End Sub
 
+    ''' <summary>Opens Settings on its Groups tab.</summary>
+    Friend Shared Function OpenGroups() As userControlSettings
+        userControlPopupMenu.EditSettings()
+        Dim oSettings As userControlSettings = Device.Screen(Of userControlSettings)()
+        oSettings.TabControlSettings.SelectedTab = oSettings.TabPageGroups
+        Return oSettings
+    End Function
+
     <Fact>
     Public Sub ContactsReadLaterCanBeAddedAndAnEmptyCategoryListGetsJustTheNewOne()
         Device.Install()
         Dim oForm As formQuickDial = Device.Start()
-        userControlPopupMenu.EditSettings()
-        Device.Screen(Of userControlSettings)().TabControlSettings.SelectedTab = Device.Screen(Of userControlSettings)().TabPageGroups
-        Device.Answer(DialogResult.Cancel, Sub() Device.Screen(Of userControlSettings)().ButtonAdd.PerformClick())
+        Dim oSettings As userControlSettings = OpenGroups()
+        Device.Answer(DialogResult.Cancel, Sub() oSettings.ButtonAdd.PerformClick())
         Assert.Single(Device.Dialogs)
         oForm.Close()
-        Device.Install(sContacts:=Device.ContactLines & "7	Evans, Eve	Eve	Evans						" & vbLf &
-                       "8	Fox, Fay	Fay	Fox						" & vbLf & "9	Green, Gil	Gil	Green						" & vbLf &
-                       "10	Hill, Hal	Hal	Hill						" & vbLf)
+        Device.Install(sContacts:=Device.ContactLines & Device.MoreContacts)
         oForm = Device.Start()
-        userControlPopupMenu.EditSettings()
-        Device.Screen(Of userControlSettings)().TabControlSettings.SelectedTab = Device.Screen(Of userControlSettings)().TabPageGroups
+        oSettings = OpenGroups()
         ' Favourites: the rows not yet in it are the four other contacts and the four new ones.
-        Device.Answer(DialogResult.Cancel, Sub() Device.Screen(Of userControlSettings)().ButtonAdd.PerformClick(),
+        Device.Answer(DialogResult.Cancel, Sub() oSettings.ButtonAdd.PerformClick(),
                       Sub(oDialog As formAddContactToCategory)
                           oDialog.ListBoxContacts.SelectedIndex = oDialog.ListBoxContacts.Items.IndexOf("Green, Gil")
                           oDialog.ButtonAdd.PerformClick()
