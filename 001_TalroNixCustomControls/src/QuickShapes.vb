@@ -1,6 +1,5 @@
 Imports System
 Imports System.Drawing
-Imports System.Runtime.CompilerServices
 Imports System.Windows.Forms
 
 Public Class QuickShapes
@@ -57,50 +56,39 @@ Public Class QuickShapes
     End Property
 
     Protected Overrides Sub OnPaint(ByVal pe As PaintEventArgs)
-        Dim orgPen As Pen = New Pen(m_PenColor)
-        Dim orfFillBrush As SolidBrush = New SolidBrush(m_FillColor)
-        Dim image As Image = Nothing
-        Dim imgAttr As Imaging.ImageAttributes = New Imaging.ImageAttributes
-        Dim textFor As SolidBrush = New SolidBrush(Me.ForeColor)
-        Dim x As Integer = 0
-        Dim y As Integer = 0
+        Dim outlinePen As Pen = New Pen(m_PenColor)
+        Dim fillBrush As SolidBrush = New SolidBrush(m_FillColor)
         ' Width and Height must both be positive, because a zero size makes the Bitmap constructor
         ' throw.
         m_bmpOffscreen = New Bitmap(Width, Height)
         Dim g As Graphics = Graphics.FromImage(m_bmpOffscreen)
-        Dim rect As Rectangle
         ' Clearing first lets the corners outside the ellipse, or the area under the line, show
         ' BackColor.
         g.Clear(Me.BackColor)
-        orgPen.Dispose()
-        orgPen = New Pen(m_PenColor)
-        rect = New Rectangle(Left, Top, Width, Height)
         Select Case m_Shape
-            Case Is = Shapes.Regtangle
-                g.FillRectangle(orfFillBrush, 0, 0, Width, Height)
+            Case Shapes.Regtangle
+                g.FillRectangle(fillBrush, 0, 0, Width, Height)
                 ' The outline uses Width - 1 and Height - 1 so its right and bottom edges stay on
                 ' the last pixel; a 100 x 40 control draws columns 0 to 99.
-                g.DrawRectangle(orgPen, 0, 0, Width - 1, Height - 1)
-            Case Is = Shapes.Ellipse
+                g.DrawRectangle(outlinePen, 0, 0, Width - 1, Height - 1)
+            Case Shapes.Ellipse
                 ' Filled first, as the rectangle is, so the fill does not cover the outline, which
                 ' stays on the last pixel as the rectangle's does.
-                g.FillEllipse(orfFillBrush, 0, 0, Width, Height)
-                g.DrawEllipse(orgPen, 0, 0, Width - 1, Height - 1)
-            Case Is = Shapes.HorizontalLine
-                g.DrawLine(orgPen, 0, 0, Width, 0)
+                g.FillEllipse(fillBrush, 0, 0, Width, Height)
+                g.DrawEllipse(outlinePen, 0, 0, Width - 1, Height - 1)
+            Case Shapes.HorizontalLine
+                g.DrawLine(outlinePen, 0, 0, Width, 0)
             ' A Shape value outside 1 to 3 leaves only the background.
             Case Else
         End Select
 
         pe.Graphics.DrawImage(m_bmpOffscreen, 0, 0)
         g.Dispose()
-        ' The bitmap is built anew on every paint, so it is released once copied, as are the pen,
-        ' brushes and attributes.
+        ' The bitmap is built anew on every paint, so it is released once copied, as are the pen and
+        ' brush.
         m_bmpOffscreen.Dispose()
-        orgPen.Dispose()
-        orfFillBrush.Dispose()
-        imgAttr.Dispose()
-        textFor.Dispose()
+        outlinePen.Dispose()
+        fillBrush.Dispose()
         ' The base method raises the Paint event for subscribers.
         MyBase.OnPaint(pe)
     End Sub
