@@ -101,11 +101,11 @@ Public Class PictureButton
 		Get
 			Return m_Image
 		End Get
-		Set(BVal As Image)
+		Set(value As Image)
 			' This is a reference comparison, so reassigning the same Image instance after editing
 			' its pixels does not repaint.
-			If BVal IsNot m_Image Then
-				m_Image = BVal
+			If value IsNot m_Image Then
+				m_Image = value
 				Invalidate()
 			End If
 		End Set
@@ -127,8 +127,8 @@ Public Class PictureButton
         Get
             Return m_ImageMarginTop
         End Get
-        Set(BVal As Int32)
-            m_ImageMarginTop = BVal
+        Set(value As Int32)
+            m_ImageMarginTop = value
         End Set
     End Property
 
@@ -136,8 +136,8 @@ Public Class PictureButton
         Get
             Return m_ImageMarginBottom
         End Get
-        Set(BVal As Int32)
-            m_ImageMarginBottom = BVal
+        Set(value As Int32)
+            m_ImageMarginBottom = value
         End Set
     End Property
 
@@ -145,8 +145,8 @@ Public Class PictureButton
         Get
             Return m_ImageMarginLeft
         End Get
-        Set(BVal As Int32)
-            m_ImageMarginLeft = BVal
+        Set(value As Int32)
+            m_ImageMarginLeft = value
         End Set
     End Property
 
@@ -154,8 +154,8 @@ Public Class PictureButton
         Get
             Return m_ImageMarginRight
         End Get
-        Set(BVal As Int32)
-            m_ImageMarginRight = BVal
+        Set(value As Int32)
+            m_ImageMarginRight = value
         End Set
     End Property
 
@@ -190,9 +190,9 @@ Public Class PictureButton
 		Get
 			Return m_ImagePressed
 		End Get
-		Set(BVal As Image)
-			If BVal IsNot m_ImagePressed Then
-				m_ImagePressed = BVal
+		Set(value As Image)
+			If value IsNot m_ImagePressed Then
+				m_ImagePressed = value
 				Invalidate()
 			End If
 		End Set
@@ -227,9 +227,9 @@ Public Class PictureButton
 		Get
 			Return m_ImageDisabled
 		End Get
-		Set(BVal As Image)
-			If BVal IsNot m_ImageDisabled Then
-				m_ImageDisabled = BVal
+		Set(value As Image)
+			If value IsNot m_ImageDisabled Then
+				m_ImageDisabled = value
 				Invalidate()
 			End If
 		End Set
@@ -242,9 +242,9 @@ Public Class PictureButton
 		Get
             Return m_SelectedState
 		End Get
-		Set(BVal As Boolean)
-            If BVal <> m_SelectedState Then
-                m_SelectedState = BVal
+		Set(value As Boolean)
+            If value <> m_SelectedState Then
+                m_SelectedState = value
                 Invalidate()
             End If
 		End Set
@@ -254,9 +254,9 @@ Public Class PictureButton
 		Get
 			Return m_ImagePressedOffsetX
 		End Get
-		Set(BVal As Integer)
-			If BVal <> m_ImagePressedOffsetX Then
-				m_ImagePressedOffsetX = BVal
+		Set(value As Integer)
+			If value <> m_ImagePressedOffsetX Then
+				m_ImagePressedOffsetX = value
 				Invalidate()
 			End If
 		End Set
@@ -266,9 +266,9 @@ Public Class PictureButton
 		Get
 			Return m_ImagePressedOffsetY
 		End Get
-		Set(BVal As Integer)
-			If BVal <> m_ImagePressedOffsetY Then
-				m_ImagePressedOffsetY = BVal
+		Set(value As Integer)
+			If value <> m_ImagePressedOffsetY Then
+				m_ImagePressedOffsetY = value
 				Invalidate()
 			End If
 		End Set
@@ -278,9 +278,9 @@ Public Class PictureButton
 		Get
 			Return m_ImageAlign
 		End Get
-		Set(BVal As ImageAlignment)
-			If BVal <> m_ImageAlign Then
-				m_ImageAlign = BVal
+		Set(value As ImageAlignment)
+			If value <> m_ImageAlign Then
+				m_ImageAlign = value
 				Invalidate()
 			End If
 		End Set
@@ -302,9 +302,9 @@ Public Class PictureButton
 		Get
 			Return m_ImageTransparentColor
 		End Get
-		Set(BVal As Color)
-			If BVal <> m_ImageTransparentColor Then
-				m_ImageTransparentColor = BVal
+		Set(value As Color)
+			If value <> m_ImageTransparentColor Then
+				m_ImageTransparentColor = value
 				Invalidate()
 			End If
 		End Set
@@ -314,9 +314,9 @@ Public Class PictureButton
 		Get
 			Return m_TextAlign
 		End Get
-		Set(BVal As TextAlignment)
-			If BVal <> m_TextAlign Then
-				m_TextAlign = BVal
+		Set(value As TextAlignment)
+			If value <> m_TextAlign Then
+				m_TextAlign = value
 				Invalidate()
 			End If
 		End Set
@@ -326,9 +326,9 @@ Public Class PictureButton
 		Get
 			Return m_TextMargin
 		End Get
-		Set(BVal As Integer)
-			If BVal <> m_TextMargin Then
-				m_TextMargin = BVal
+		Set(value As Integer)
+			If value <> m_TextMargin Then
+				m_TextMargin = value
 				Invalidate()
 			End If
 		End Set
@@ -338,9 +338,9 @@ Public Class PictureButton
 		Get
 			Return m_Outline
 		End Get
-		Set(BVal As Boolean)
-			If BVal <> m_Outline Then
-				m_Outline = BVal
+		Set(value As Boolean)
+			If value <> m_Outline Then
+				m_Outline = value
 				Invalidate()
 			End If
 		End Set
@@ -350,9 +350,9 @@ Public Class PictureButton
 		Get
 			Return m_OutlineColor
 		End Get
-		Set(BVal As Color)
-			If BVal <> m_OutlineColor Then
-				m_OutlineColor = BVal
+		Set(value As Color)
+			If value <> m_OutlineColor Then
+				m_OutlineColor = value
 				Invalidate()
 			End If
 		End Set
@@ -362,9 +362,9 @@ Public Class PictureButton
 		Get
 			Return m_OutlineWidth
 		End Get
-		Set(BVal As Integer)
-			If BVal <> m_OutlineWidth Then
-				m_OutlineWidth = BVal
+		Set(value As Integer)
+			If value <> m_OutlineWidth Then
+				m_OutlineWidth = value
 				Invalidate()
 			End If
 		End Set
@@ -374,9 +374,9 @@ Public Class PictureButton
 		Get
 			Return m_OutlineWhenSelected
 		End Get
-		Set(BVal As Boolean)
-			If BVal <> m_OutlineWhenSelected Then
-				m_OutlineWhenSelected = BVal
+		Set(value As Boolean)
+			If value <> m_OutlineWhenSelected Then
+				m_OutlineWhenSelected = value
 				Invalidate()
 			End If
 		End Set
@@ -386,9 +386,9 @@ Public Class PictureButton
 		Get
 			Return m_OutlineColorWhenSelected
 		End Get
-		Set(BVal As Color)
-			If BVal <> m_OutlineColorWhenSelected Then
-				m_OutlineColorWhenSelected = BVal
+		Set(value As Color)
+			If value <> m_OutlineColorWhenSelected Then
+				m_OutlineColorWhenSelected = value
 				Invalidate()
 			End If
 		End Set
@@ -398,9 +398,9 @@ Public Class PictureButton
 		Get
 			Return m_OutlineWidthWhenSelected
 		End Get
-		Set(BVal As Integer)
-			If BVal <> m_OutlineWidthWhenSelected Then
-				m_OutlineWidthWhenSelected = BVal
+		Set(value As Integer)
+			If value <> m_OutlineWidthWhenSelected Then
+				m_OutlineWidthWhenSelected = value
 				Invalidate()
 			End If
         End Set
@@ -410,9 +410,9 @@ Public Class PictureButton
 		Get
 			Return m_OutlineWhenPressed
 		End Get
-		Set(BVal As Boolean)
-			If BVal <> m_OutlineWhenPressed Then
-				m_OutlineWhenPressed = BVal
+		Set(value As Boolean)
+			If value <> m_OutlineWhenPressed Then
+				m_OutlineWhenPressed = value
 				Invalidate()
 			End If
 		End Set
@@ -422,9 +422,9 @@ Public Class PictureButton
 		Get
 			Return m_OutlineColorWhenPressed
 		End Get
-		Set(BVal As Color)
-			If BVal <> m_OutlineColorWhenPressed Then
-				m_OutlineColorWhenPressed = BVal
+		Set(value As Color)
+			If value <> m_OutlineColorWhenPressed Then
+				m_OutlineColorWhenPressed = value
 				Invalidate()
 			End If
 		End Set
@@ -434,9 +434,9 @@ Public Class PictureButton
 		Get
 			Return m_OutlineWidthWhenPressed
 		End Get
-		Set(BVal As Integer)
-			If BVal <> m_OutlineWidthWhenPressed Then
-				m_OutlineWidthWhenPressed = BVal
+		Set(value As Integer)
+			If value <> m_OutlineWidthWhenPressed Then
+				m_OutlineWidthWhenPressed = value
 				Invalidate()
 			End If
         End Set
@@ -446,9 +446,9 @@ Public Class PictureButton
 		Get
             Return m_BackColorWhenSelected
 		End Get
-		Set(BVal As Color)
-            If BVal <> m_BackColorWhenSelected Then
-                m_BackColorWhenSelected = BVal
+		Set(value As Color)
+            If value <> m_BackColorWhenSelected Then
+                m_BackColorWhenSelected = value
                 Invalidate()
             End If
 		End Set
@@ -458,9 +458,9 @@ Public Class PictureButton
 		Get
 			Return m_BackColorWhenPushed
 		End Get
-		Set(BVal As Color)
-			If BVal <> m_BackColorWhenPushed Then
-				m_BackColorWhenPushed = BVal
+		Set(value As Color)
+			If value <> m_BackColorWhenPushed Then
+				m_BackColorWhenPushed = value
 				Invalidate()
 			End If
 		End Set
@@ -470,8 +470,8 @@ Public Class PictureButton
         Get
             Return m_ForeColorWhenSelected
         End Get
-        Set(ByVal BVal As Color)
-            m_ForeColorWhenSelected = BVal
+        Set(ByVal value As Color)
+            m_ForeColorWhenSelected = value
         End Set
     End Property
 
@@ -479,8 +479,8 @@ Public Class PictureButton
         Get
             Return m_ForeColorWhenPushed
         End Get
-        Set(ByVal BVal As Color)
-            m_ForeColorWhenPushed = BVal
+        Set(ByVal value As Color)
+            m_ForeColorWhenPushed = value
         End Set
     End Property
 
@@ -488,8 +488,8 @@ Public Class PictureButton
         Get
             Return m_FontWhenSelected
         End Get
-        Set(ByVal BVal As Font)
-            m_FontWhenSelected = BVal
+        Set(ByVal value As Font)
+            m_FontWhenSelected = value
         End Set
     End Property
 
@@ -497,8 +497,8 @@ Public Class PictureButton
         Get
             Return m_DesignMode
         End Get
-        Set(ByVal BVal As Boolean)
-            m_DesignMode = BVal
+        Set(ByVal value As Boolean)
+            m_DesignMode = value
         End Set
     End Property
 
@@ -521,23 +521,20 @@ Public Class PictureButton
         Dim fnt As Font
         Dim bshText, bshTextSelected, bshTextPushed As SolidBrush
         Dim g As Graphics
-        Dim BackBrush As New SolidBrush(Me.BackColor)
         Dim img As Image = Nothing
         Dim imgControl As Image = Nothing
-        Dim shift, shiftp As Object
+        Dim marginsWidth, marginsHeight As Object
         Dim ratio As Double
-        Dim ph, pw As Object
+        Dim areaHeight, areaWidth As Object
         Dim x, y, ix, iy As Integer
-        Dim Pen_Width, Pen_Height As Object
-        Dim icoPh, icoPw, icoShift, icoHeight, icoWidth, icoShiftp As Integer
+        Dim imageWidth, imageHeight As Object
+        Dim icoPh, icoPw, icoHeight, icoWidth As Integer
         Dim ia As Imaging.ImageAttributes
         Dim pen As Pen
-        Dim lngtextLength, lngtextHeight As Integer
+        Dim textWidth, textHeight As Integer
         Dim arrWrappedText As ArrayList
         Dim rectDest As Rectangle
-        Dim intText As Integer
-        Dim strWrapText, zSeg As String
-        Dim zW As String
+        Dim wrappedLine As String
         Dim rectSource As Rectangle
         Dim gScreen As Graphics = pe.Graphics
 
@@ -548,8 +545,8 @@ Public Class PictureButton
 
         Dim intTextX As Integer = 0
         Dim intTextY As Integer = 0
-        lngtextLength = 0
-        lngtextHeight = 0
+        textWidth = 0
+        textHeight = 0
 
         ' Layout is suspended for the whole paint and resumed after the bitmap is copied to the
         ' screen.
@@ -633,12 +630,10 @@ Public Class PictureButton
         End If
 
 
-        Dim zz As Boolean = True
-
-        ' Because zz is True, this case runs while pressed. ix and iy shift the image, icon and
-        ' text together by the pressed offsets, which default to 2, 2.
+        ' ix and iy shift the image, icon and text together by the pressed offsets, which default
+        ' to 2, 2.
         Select Case bPushed
-            Case zz
+            Case True
                 ix = ImagePressedOffsetX
                 iy = ImagePressedOffsetY
 
@@ -650,13 +645,13 @@ Public Class PictureButton
 
         If img IsNot Nothing Then
 
-            ph = Me.Height
-            pw = Me.Width
-            Pen_Height = img.Height
-            Pen_Width = img.Width
+            areaHeight = Me.Height
+            areaWidth = Me.Width
+            imageHeight = img.Height
+            imageWidth = img.Width
 
-            shift = Me.m_ImageMarginRight + Me.m_ImageMarginLeft
-            shiftp = Me.m_ImageMarginBottom + Me.m_ImageMarginTop
+            marginsWidth = Me.m_ImageMarginRight + Me.m_ImageMarginLeft
+            marginsHeight = Me.m_ImageMarginBottom + Me.m_ImageMarginTop
 
             Select Case Me.ImageAlign
                 Case ImageAlignment.TopLeft
@@ -664,101 +659,101 @@ Public Class PictureButton
                     y = 1
 
                 Case ImageAlignment.TopCentre
-                    ' Pen_Width and pw are Object, so this division is late-bound and yields a
-                    ' Double. Assigning it to an Integer rounds to even, so (75 - 40) / 2 = 17.5
-                    ' becomes 18. Left and top keep a 1 px gap, right keeps 2 px, and bottom keeps
+                    ' imageWidth and areaWidth are Object, so this division is late-bound and
+                    ' yields a Double. Assigning it to an Integer rounds to even, so (75 - 40) / 2
+                    ' = 17.5 becomes 18. Left and top keep a 1 px gap, right keeps 2 px, and bottom keeps
                     ' none.
-                    x = (pw - Pen_Width) / 2
+                    x = (areaWidth - imageWidth) / 2
                     y = 1
 
                 Case ImageAlignment.TopRight
-                    x = (pw - Pen_Width) - 2
+                    x = (areaWidth - imageWidth) - 2
                     y = 1
 
                 Case ImageAlignment.MiddleLeft
                     x = 1
-                    y = (ph - Pen_Height) / 2
+                    y = (areaHeight - imageHeight) / 2
 
                 Case ImageAlignment.MiddleCentre
-                    x = (pw - Pen_Width) / 2
-                    y = (ph - Pen_Height) / 2
+                    x = (areaWidth - imageWidth) / 2
+                    y = (areaHeight - imageHeight) / 2
 
                 Case ImageAlignment.MiddleRight
-                    x = (pw - Pen_Width) - 2
-                    y = (ph - Pen_Height) / 2
+                    x = (areaWidth - imageWidth) - 2
+                    y = (areaHeight - imageHeight) / 2
 
                 Case ImageAlignment.BottomLeft
                     x = 1
-                    y = ph - Pen_Height
+                    y = areaHeight - imageHeight
 
                 Case ImageAlignment.BottomCentre
-                    x = ((pw - Pen_Width) / 2)
-                    y = ph - Pen_Height
+                    x = ((areaWidth - imageWidth) / 2)
+                    y = areaHeight - imageHeight
 
                 Case ImageAlignment.BottomRight
-                    x = (pw - Pen_Width) - 2
-                    y = ph - Pen_Height
+                    x = (areaWidth - imageWidth) - 2
+                    y = areaHeight - imageHeight
 
                 Case ImageAlignment.Stretch
                     x = 0
                     y = 0
-                    Pen_Width = pw
-                    Pen_Height = ph
+                    imageWidth = areaWidth
+                    imageHeight = areaHeight
 
                 Case ImageAlignment.Fit
                     ' For Fit, the area shrinks by the margin totals and the image size grows by
                     ' them. Scaling happens only when the image plus margins is larger than that
                     ' area.
-                    pw = Width - shift
-                    ph = Height - shiftp
+                    areaWidth = Width - marginsWidth
+                    areaHeight = Height - marginsHeight
 
-                    Pen_Height = img.Height + shiftp
-                    Pen_Width = img.Width + shift
+                    imageHeight = img.Height + marginsHeight
+                    imageWidth = img.Width + marginsWidth
 
-                    If Pen_Height > ph Or Pen_Width > pw Then
+                    If imageHeight > areaHeight Or imageWidth > areaWidth Then
                         ' Ratio is height over width, so it keeps the image's proportion when one
                         ' side is clamped. For example, a 50x200 image in a 100x60 area with no
-                        ' margins takes the img.Height branch: Pen_Height becomes 60, Pen_Width 60
-                        ' / 4 = 15, and x is (100 - 15) / 2 = 42.5, which is stored as 42.
-                        ratio = (Pen_Height / Pen_Width)
+                        ' margins takes the img.Height branch: imageHeight becomes 60, imageWidth
+                        ' 60 / 4 = 15, and x is (100 - 15) / 2 = 42.5, which is stored as 42.
+                        ratio = (imageHeight / imageWidth)
 
                         Select Case True
-                            Case Pen_Height > ph And Pen_Width > pw
+                            Case imageHeight > areaHeight And imageWidth > areaWidth
                                 ' The side that overflows its area the most is clamped, so the
                                 ' other side fits too.
-                                If Pen_Width / pw > Pen_Height / ph Then
-                                    Pen_Width = pw
-                                    Pen_Height = Pen_Width * ratio
-                                ElseIf Pen_Height / ph > Pen_Width / pw Then
-                                    Pen_Height = ph
-                                    Pen_Width = Pen_Height / ratio
+                                If imageWidth / areaWidth > imageHeight / areaHeight Then
+                                    imageWidth = areaWidth
+                                    imageHeight = imageWidth * ratio
+                                ElseIf imageHeight / areaHeight > imageWidth / areaWidth Then
+                                    imageHeight = areaHeight
+                                    imageWidth = imageHeight / ratio
                                 Else
-                                    Pen_Width = pw
-                                    Pen_Height = ph
+                                    imageWidth = areaWidth
+                                    imageHeight = areaHeight
                                 End If
 
-                            Case img.Height > ph
-                                Pen_Height = ph
-                                Pen_Width = Pen_Height / ratio
+                            Case img.Height > areaHeight
+                                imageHeight = areaHeight
+                                imageWidth = imageHeight / ratio
 
-                            Case img.Width > pw
-                                Pen_Width = pw
-                                Pen_Height = Pen_Width * ratio
+                            Case img.Width > areaWidth
+                                imageWidth = areaWidth
+                                imageHeight = imageWidth * ratio
 
                         End Select
                     End If
 
-                    x = (pw - Pen_Width) / 2
-                    y = (ph - Pen_Height) / 2
+                    x = (areaWidth - imageWidth) / 2
+                    y = (areaHeight - imageHeight) / 2
 
             End Select
 
             If ImageAlign = ImageAlignment.Fit Then
                 ' Fit centres the image inside the area reduced by the margins, so the left and
                 ' top margins are added back here. The other alignments ignore the margins.
-                rectDest = New Rectangle(x + ix + m_ImageMarginLeft, y + iy + m_ImageMarginTop, Pen_Width, Pen_Height)
+                rectDest = New Rectangle(x + ix + m_ImageMarginLeft, y + iy + m_ImageMarginTop, imageWidth, imageHeight)
             Else
-                rectDest = New Rectangle(x + ix, y + iy, Pen_Width, Pen_Height)
+                rectDest = New Rectangle(x + ix, y + iy, imageWidth, imageHeight)
             End If
 
             ' This runs after the linked picture is drawn with the same attributes, so the colour
@@ -777,8 +772,6 @@ Public Class PictureButton
             icoPw = Me.Width
             icoHeight = Me.Icon.Height
             icoWidth = Me.Icon.Width
-            icoShift = Me.m_ImageMarginRight + Me.m_ImageMarginLeft
-            icoShiftp = Me.m_ImageMarginBottom + Me.m_ImageMarginTop
 
             Select Case Me.IconAlign
                 Case PictureButton.IconAlignment.TopLeft
@@ -855,10 +848,7 @@ Public Class PictureButton
         If Text <> "" Then 'Kind of a TextWrap hack - don't draw the text if there is no text.
 
             arrWrappedText = New ArrayList
-            intText = 0
-            strWrapText = Nothing
-            zSeg = Nothing
-            lngtextLength = 0
+            textWidth = 0
 
             If SelectedState And FontWhenSelected IsNot Nothing Then ' Want to use a different font?
                 ' A new Font is built from name, size and style, so other settings of the source
@@ -871,103 +861,102 @@ Public Class PictureButton
 
             ' Widths and heights are measured on the screen Graphics and stored in Integers, so
             ' fractional sizes are rounded.
-            lngtextLength = gScreen.MeasureString(Text, fnt).Width
-            lngtextHeight = gScreen.MeasureString(Text, fnt).Height
+            textWidth = gScreen.MeasureString(Text, fnt).Width
+            textHeight = gScreen.MeasureString(Text, fnt).Height
 
             ' Determine if the string will fit on the control...
-            If (lngtextLength <= Me.Width) Then
+            If (textWidth <= Me.Width) Then
                 arrWrappedText.Add(Text)
             Else
 
                 ' A single word longer than the limit is split by the hyphen rule below.
-                Dim seg(0) As String
-                Dim z As Int32
-                Dim zInc As Int32
+                Dim words() As String
+                Dim wordIndex As Int32
+                Dim charIndex As Int32
                 Dim limit As Int32
-                Dim zD As String
-                Dim sWidth As String = ""
-                Dim zNext As String = ""
-                Dim zLast As String = Nothing
-                Dim zChar As String
+                Dim currentWord As String
+                Dim lineText As String = ""
+                Dim lastCharacter As String = Nothing
+                Dim character As String
 
-                seg = Text.Split(" "c)
+                words = Text.Split(" "c)
                 ' Only want to wrap at spaces..
                 limit = Me.Width - 10 - (TextMargin * 2)
-                z = 0
-                zInc = 0
+                wordIndex = 0
+                charIndex = 0
                 Do
-                    zD = seg(z)
-                    zChar = Text.Substring(zInc, 1)
-                    sWidth = sWidth & zChar
+                    currentWord = words(wordIndex)
+                    character = Text.Substring(charIndex, 1)
+                    lineText = lineText & character
                     ' The text is walked one character at a time. When the running line reaches
                     ' the limit in the middle of a word, the line is cut before the current
                     ' character and ends with a hyphen, and that character starts the next line.
-                    If gScreen.MeasureString(sWidth, fnt).Width >= limit And zLast <> " " And zD <> "breasts!" Then
-                        arrWrappedText.Add(sWidth.Substring(0, sWidth.Length - 1) & "-")
-                        sWidth = zChar
+                    If gScreen.MeasureString(lineText, fnt).Width >= limit And lastCharacter <> " " And currentWord <> "breasts!" Then
+                        arrWrappedText.Add(lineText.Substring(0, lineText.Length - 1) & "-")
+                        lineText = character
                     End If
-                    zInc = zInc + 1
-                    If zChar = " " And z < seg.Length - 1 Then
-                        z = z + 1
+                    charIndex = charIndex + 1
+                    If character = " " And wordIndex < words.Length - 1 Then
+                        wordIndex = wordIndex + 1
                         ' At each space the next whole word is measured ahead. If adding it would
                         ' reach the limit, the line ends here and its trailing space is dropped.
-                        If gScreen.MeasureString(sWidth & " " & seg(z), fnt).Width >= limit Then
-                            arrWrappedText.Add(sWidth.Substring(0, sWidth.Length - 1))
-                            sWidth = ""
+                        If gScreen.MeasureString(lineText & " " & words(wordIndex), fnt).Width >= limit Then
+                            arrWrappedText.Add(lineText.Substring(0, lineText.Length - 1))
+                            lineText = ""
                         End If
                     End If
                     ' The text remaining after the last break is always added as the final line.
-                    If zInc = Text.Length Then
-                        arrWrappedText.Add(sWidth)
+                    If charIndex = Text.Length Then
+                        arrWrappedText.Add(lineText)
                         Exit Do
                     End If
-                    zLast = zChar
+                    lastCharacter = character
                 Loop
 
             End If
 
             For i As Int32 = 1 To arrWrappedText.Count
 
-                zW = arrWrappedText.Item(i - 1)
-                lngtextLength = gScreen.MeasureString(zW, fnt).Width
+                wrappedLine = arrWrappedText.Item(i - 1)
+                textWidth = gScreen.MeasureString(wrappedLine, fnt).Width
                 Select Case TextAlign
                     Case TextAlignment.TopLeft
                         intTextX = 2 + TextMargin
-                        intTextY = 2 + TextMargin + ((i - 1) * lngtextHeight)
+                        intTextY = 2 + TextMargin + ((i - 1) * textHeight)
 
                     Case TextAlignment.TopCentre
-                        intTextX = Width / 2 - lngtextLength / 2
-                        intTextY = 2 + TextMargin + ((i - 1) * lngtextHeight)
+                        intTextX = Width / 2 - textWidth / 2
+                        intTextY = 2 + TextMargin + ((i - 1) * textHeight)
 
                     Case TextAlignment.TopRight
-                        intTextX = Width - 5 - TextMargin - lngtextLength
-                        intTextY = 2 + TextMargin + ((i - 1) * lngtextHeight)
+                        intTextX = Width - 5 - TextMargin - textWidth
+                        intTextY = 2 + TextMargin + ((i - 1) * textHeight)
 
                     Case TextAlignment.MiddleLeft
                         intTextX = 2 + TextMargin
-                        intTextY = Height / 2 - (lngtextHeight / 2) - (arrWrappedText.Count * (lngtextHeight)) / 2 + ((i - 1) * lngtextHeight) + (lngtextHeight / 2)
+                        intTextY = Height / 2 - (textHeight / 2) - (arrWrappedText.Count * (textHeight)) / 2 + ((i - 1) * textHeight) + (textHeight / 2)
 
                     Case TextAlignment.MiddleCentre
-                        intTextX = Width / 2 - lngtextLength / 2
-                        intTextY = Height / 2 - (lngtextHeight / 2) - (arrWrappedText.Count * (lngtextHeight)) / 2 + ((i - 1) * lngtextHeight) + (lngtextHeight / 2)
+                        intTextX = Width / 2 - textWidth / 2
+                        intTextY = Height / 2 - (textHeight / 2) - (arrWrappedText.Count * (textHeight)) / 2 + ((i - 1) * textHeight) + (textHeight / 2)
 
                     Case TextAlignment.MiddleRight
-                        intTextX = Width - 5 - TextMargin - lngtextLength
-                        intTextY = Height / 2 - (lngtextHeight / 2) - (arrWrappedText.Count * (lngtextHeight)) / 2 + ((i - 1) * lngtextHeight) + (lngtextHeight / 2)
+                        intTextX = Width - 5 - TextMargin - textWidth
+                        intTextY = Height / 2 - (textHeight / 2) - (arrWrappedText.Count * (textHeight)) / 2 + ((i - 1) * textHeight) + (textHeight / 2)
 
                     Case TextAlignment.BottomLeft
                         intTextX = 2 + TextMargin
                         ' The last line ends at Height - 5 - TextMargin, and earlier lines stack
                         ' upward from it.
-                        intTextY = Height - 5 - TextMargin - lngtextHeight - ((arrWrappedText.Count - i) * lngtextHeight)
+                        intTextY = Height - 5 - TextMargin - textHeight - ((arrWrappedText.Count - i) * textHeight)
 
                     Case TextAlignment.BottomCentre
-                        intTextX = (Width / 2) - (lngtextLength / 2)
-                        intTextY = Height - 5 - TextMargin - lngtextHeight - ((arrWrappedText.Count - i) * lngtextHeight)
+                        intTextX = (Width / 2) - (textWidth / 2)
+                        intTextY = Height - 5 - TextMargin - textHeight - ((arrWrappedText.Count - i) * textHeight)
 
                     Case TextAlignment.BottomRight
-                        intTextX = Width - 5 - TextMargin - lngtextLength
-                        intTextY = Height - 5 - TextMargin - lngtextHeight - ((arrWrappedText.Count - i) * lngtextHeight)
+                        intTextX = Width - 5 - TextMargin - textWidth
+                        intTextY = Height - 5 - TextMargin - textHeight - ((arrWrappedText.Count - i) * textHeight)
 
                 End Select
 
@@ -977,13 +966,13 @@ Public Class PictureButton
                 ' ForeColorWhenSelected.
                 Select Case True
                     Case bPushed And bshTextPushed IsNot Nothing
-                        g.DrawString(zW, fnt, bshTextPushed, intTextX + ix, intTextY + iy)
+                        g.DrawString(wrappedLine, fnt, bshTextPushed, intTextX + ix, intTextY + iy)
 
                     Case (Not SelectedState) Or (bshTextSelected Is Nothing)
-                        g.DrawString(zW, fnt, bshText, intTextX + ix, intTextY + iy)
+                        g.DrawString(wrappedLine, fnt, bshText, intTextX + ix, intTextY + iy)
 
                     Case Else
-                        g.DrawString(zW, fnt, bshTextSelected, intTextX + ix, intTextY + iy)
+                        g.DrawString(wrappedLine, fnt, bshTextSelected, intTextX + ix, intTextY + iy)
 
                 End Select
 
@@ -999,7 +988,6 @@ Public Class PictureButton
         m_bmpOffscreen.Dispose()
         ' The brushes, font, pen and attributes made for this paint are released with it.
         ia.Dispose()
-        BackBrush.Dispose()
         bshText.Dispose()
         bshTextSelected.Dispose()
         bshTextPushed.Dispose()
