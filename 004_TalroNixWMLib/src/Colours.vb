@@ -92,7 +92,7 @@ Public Class Colours
                     _hue = value
                     'this algorithm is set up to handle negative and > 360 values
                     'for Hue
-                    While _Hue < 0
+                    While _hue < 0
                         _hue += 360
                     End While
                     While _hue >= 360
@@ -125,9 +125,8 @@ Public Class Colours
                 ' not altered.
                 Dim result As Bitmap = New Bitmap(img)
                 Dim bmData As BitmapData
-                Dim newData As Bitmap = result
 
-                With newData
+                With result
                     Dim pixelOffset As Integer
                     Dim r, g, b As Double
                     Dim hh As Double
@@ -163,7 +162,6 @@ Public Class Colours
                     ' locked, so the write back below must come before UnlockBits.
                     Copy(ptr, rgbValues, 0, bytesToCopy)
 
-                    Dim cnt As Integer = 0
                     Dim x As Integer
                     Dim y As Integer
 
@@ -420,7 +418,7 @@ NextPixel:
                 ' The Graphics is disposed even if drawing throws. The returned bitmap belongs to
                 ' the caller.
                 If Not g Is Nothing Then
-                    CType(g, IDisposable).Dispose()
+                    g.Dispose()
                 End If
                 ' The bitmap read only for its size is released too, which also frees the file.
                 source_clrImage.Dispose()

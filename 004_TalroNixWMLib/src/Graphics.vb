@@ -13,21 +13,20 @@ Public Class Graphics
             End Using
         End Function
         Public Shared Function ExtractIcon(ByVal sFile As String, ByVal bLarge As Boolean, Optional ByVal iIndex As Integer = 0) As System.Drawing.Icon
-            Dim X As Integer = 0
+            Dim iIconsFound As Integer = 0
             Dim IcoHandleLarge(1) As IntPtr
             Dim IcoHandleSmall(1) As IntPtr
             Try
                 If bLarge Then
                     ' For large icons the arrays are swapped, so the requested size always lands
                     ' in IcoHandleSmall, the only array read below.
-                    X = ExtractIconEx(sFile, iIndex, IcoHandleSmall, IcoHandleLarge, 1)
+                    iIconsFound = ExtractIconEx(sFile, iIndex, IcoHandleSmall, IcoHandleLarge, 1)
                 Else
-                    X = ExtractIconEx(sFile, iIndex, IcoHandleLarge, IcoHandleSmall, 1)
+                    iIconsFound = ExtractIconEx(sFile, iIndex, IcoHandleLarge, IcoHandleSmall, 1)
                 End If
-                If X > 0 And IcoHandleSmall(0) <> IntPtr.Zero Then
+                If iIconsFound > 0 And IcoHandleSmall(0) <> IntPtr.Zero Then
                     ' A clone is returned because the handle it came from is destroyed in Finally.
-                    Dim ico As System.Drawing.Icon = CType(Drawing.Icon.FromHandle(IcoHandleSmall(0)).Clone, Drawing.Icon)
-                    Return ico
+                    Return CType(Drawing.Icon.FromHandle(IcoHandleSmall(0)).Clone, Drawing.Icon)
                 Else
                     Return Nothing
                 End If

@@ -1,7 +1,7 @@
 Public Class formEULA
 
 
-    Private m_EULA_Resource
+    Private m_EULA_Resource As String
 
     Public Property EULA_Resource() As String
 
