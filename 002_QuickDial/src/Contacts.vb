@@ -113,24 +113,24 @@ Public Class Contacts
     ' Index allows you to find the first entry for a letter in the list displayed
     Dim i As Integer = 0
     Dim PosOfChar As Integer = 0
-    Dim bInvalidCharAdded As Object = False
-    Dim sContact As ContactRecord
+    Dim bInvalidCharAdded As Boolean = False
+    Dim oContact As ContactRecord
     For i = 1 To Contacts.IndexString.Length
       m_Index(i - 1) = -1
 
     Next
 
     For i = 1 To m_Contact.Count
-      sContact = m_Contact(i - 1)
+      oContact = m_Contact(i - 1)
       ' Store original position:
-      PosOfChar = IndexPosition(sContact.FileAs)
+      PosOfChar = IndexPosition(oContact.FileAs)
 
       If PosOfChar = -1 Then
         If bInvalidCharAdded = False Then
           bInvalidCharAdded = True
           TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, "Contacts not indexed (invalid character)")
         End If
-        TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, sContact.FileAs)
+        TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, oContact.FileAs)
       ElseIf m_Index(PosOfChar) = -1 Then
         m_Index(PosOfChar) = i - 1
       End If
@@ -151,9 +151,9 @@ Public Class Contacts
 
   End Sub
 
-  Public Shared Sub Add(ByVal sContact As ContactRecord)
+  Public Shared Sub Add(ByVal oContact As ContactRecord)
 
-    m_Contact.Add(sContact)
+    m_Contact.Add(oContact)
 
   End Sub
 
@@ -178,7 +178,7 @@ Public Class Contacts
 #End Region
 
 #Region "Read Contacts from Outlook"
-  Public Shared Sub ReadContacts(ByVal DummuObject As Object)
+  Public Shared Sub ReadContacts(ByVal stateInfo As Object)
     Dim bIsFavourite, bIsPictureDial, bIsWork, bIsSpeedDial As Boolean
     Dim osOutlookSession As OutlookSession
     ' These records are structures and ArrayList.Add stores a boxed copy, so reusing one variable
@@ -277,7 +277,7 @@ Public Class Contacts
         dcNewContact.LastName = itmItem.LastName
         ' PictureAvailable only records whether a picture exists. The bitmap itself is kept only
         ' for picture-dial entries.
-        dcNewContact.PictureAvailable = IIf(itmItem.Picture Is Nothing, False, True)
+        dcNewContact.PictureAvailable = itmItem.Picture IsNot Nothing
         dcNewContact.CategoryUpdateStatus = Contacts.CategoryUpdateStatus.NoChange
         dcNewContact.Favourite = bIsFavourite
         dcNewContact.PictureDial = bIsPictureDial
@@ -317,7 +317,7 @@ Public Class Contacts
 #Region "Find Contacts"
   Public Shared Sub FindContacts()
     Dim bEnd As Boolean
-    Dim bFound As Object = False
+    Dim bFound As Boolean = False
     Dim cThis As ContactRecord
     Dim sSearch As String = SearchString
 
@@ -449,7 +449,7 @@ Public Class Contacts
 
         If CategoriesNeedsUpdating(oCon.Categories, dcContact, My.Resources.CATEGORY_FAVOURITES) Then
 
-          oCon.Categories = UpdateCateogies(oCon.Categories, dcContact, My.Resources.CATEGORY_FAVOURITES)
+          oCon.Categories = UpdateCategories(oCon.Categories, dcContact, My.Resources.CATEGORY_FAVOURITES)
 
           oCon.Update()
         End If
@@ -468,7 +468,7 @@ Public Class Contacts
 
         If CategoriesNeedsUpdating(oCon.Categories, dcContact, My.Resources.CATEGORY_PICTUREDIAL) Then
 
-          oCon.Categories = UpdateCateogies(oCon.Categories, dcContact, My.Resources.CATEGORY_PICTUREDIAL)
+          oCon.Categories = UpdateCategories(oCon.Categories, dcContact, My.Resources.CATEGORY_PICTUREDIAL)
 
           oCon.Update()
         End If
@@ -488,7 +488,7 @@ Public Class Contacts
 
         If CategoriesNeedsUpdating(oCon.Categories, dcContact, My.Resources.CATEGORY_WORK) Then
 
-          oCon.Categories = UpdateCateogies(oCon.Categories, dcContact, My.Resources.CATEGORY_WORK)
+          oCon.Categories = UpdateCategories(oCon.Categories, dcContact, My.Resources.CATEGORY_WORK)
 
           oCon.Update()
         End If
@@ -507,7 +507,7 @@ Public Class Contacts
 
         If CategoriesNeedsUpdating(oCon.Categories, dcContact, My.Resources.CATEGORY_SPEEDDIAL) Then
 
-          oCon.Categories = UpdateCateogies(oCon.Categories, dcContact, My.Resources.CATEGORY_SPEEDDIAL)
+          oCon.Categories = UpdateCategories(oCon.Categories, dcContact, My.Resources.CATEGORY_SPEEDDIAL)
 
           oCon.Update()
         End If
@@ -603,12 +603,12 @@ Public Class Contacts
 #End Region
 
 #Region "Update Categories"
-  Private Shared Function UpdateCateogies(ByVal OutlookCategories As String, ByVal QuickDialContact As ContactRecord, ByVal QuickDialCategory As String)
+  Private Shared Function UpdateCategories(ByVal OutlookCategories As String, ByVal QuickDialContact As ContactRecord, ByVal QuickDialCategory As String)
 
     ' Entries go into slots 1 to 64 and slot 0 stays unused. A categories string with more than 64
     ' entries overflows this array.
     Dim sSplitArray(64) As String
-    Dim iItems As Object = 0
+    Dim iItems As Integer = 0
     Dim i As Integer
     Dim iPos As Integer = 0
     Dim sThis As String
@@ -716,24 +716,24 @@ Public Class Favourites
     ' Index allows you to find the first entry for a letter in the list displayed
     Dim i As Integer = 0
     Dim PosOfChar As Integer = 0
-    Dim bInvalidCharAdded As Object = False
-    Dim sContact As Contacts.ContactRecord
+    Dim bInvalidCharAdded As Boolean = False
+    Dim oContact As Contacts.ContactRecord
     For i = 1 To Contacts.IndexString.Length
       m_Index(i - 1) = -1
 
     Next
 
     For i = 1 To m_Contact.Count
-      sContact = m_Contact(i - 1)
+      oContact = m_Contact(i - 1)
       ' Store original position:
-      PosOfChar = Contacts.IndexPosition(sContact.FileAs)
+      PosOfChar = Contacts.IndexPosition(oContact.FileAs)
 
       If PosOfChar = -1 Then
         If bInvalidCharAdded = False Then
           bInvalidCharAdded = True
           TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, "Favourite Contacts not indexed (invalid character)")
         End If
-        TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, sContact.FileAs)
+        TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, oContact.FileAs)
       ElseIf m_Index(PosOfChar) = -1 Then
         m_Index(PosOfChar) = i - 1
       End If
@@ -750,9 +750,9 @@ Public Class Favourites
 #End Region
 
 #Region "Add"
-  Public Shared Sub Add(ByVal sContact As Contacts.ContactRecord)
+  Public Shared Sub Add(ByVal oContact As Contacts.ContactRecord)
 
-    m_Contact.Add(sContact)
+    m_Contact.Add(oContact)
 
   End Sub
 #End Region
@@ -804,26 +804,26 @@ Public Class PictureDial
     ' Index allows you to find the first entry for a letter in the list displayed
     Dim i As Integer = 0
     Dim PosOfChar As Integer = 0
-    Dim bInvalidCharAdded As Object = False
-    Dim sContact As Contacts.ContactRecord
+    Dim bInvalidCharAdded As Boolean = False
+    Dim oContact As Contacts.ContactRecord
 
-    Dim sRealContact As Microsoft.WindowsMobile.PocketOutlook.Contact
+    Dim oRealContact As Microsoft.WindowsMobile.PocketOutlook.Contact
     For i = 1 To Contacts.IndexString.Length
       m_Index(i - 1) = -1
 
     Next
 
     For i = 1 To m_Contact.Count
-      sContact = m_Contact(i - 1)
+      oContact = m_Contact(i - 1)
       ' Store original position:
-      PosOfChar = Contacts.IndexPosition(sContact.FileAs)
+      PosOfChar = Contacts.IndexPosition(oContact.FileAs)
 
       If PosOfChar = -1 Then
         If bInvalidCharAdded = False Then
           bInvalidCharAdded = True
           TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, "Contacts not indexed (invalid character)")
         End If
-        TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, sContact.FileAs)
+        TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, oContact.FileAs)
       Else
         If m_Index(PosOfChar) = -1 Then
           m_Index(PosOfChar) = i - 1
@@ -833,17 +833,17 @@ Public Class PictureDial
         ' The picture and first name are reloaded from the address book for every indexed entry.
         ' Entries whose FileAs starts with a character outside IndexString keep their stored
         ' values.
-        sRealContact = New Microsoft.WindowsMobile.PocketOutlook.Contact(sContact.ItemID)
+        oRealContact = New Microsoft.WindowsMobile.PocketOutlook.Contact(oContact.ItemID)
 
-        sContact.Picture = sRealContact.Picture
+        oContact.Picture = oRealContact.Picture
 
         ' The line below makes sure just to get single name
-        sContact.FirstName = IIf(sRealContact.FirstName <> "", sRealContact.FirstName, sRealContact.FileAs)
+        oContact.FirstName = IIf(oRealContact.FirstName <> "", oRealContact.FirstName, oRealContact.FileAs)
 
 
-        ' sContact is a structure copy, so it must be written back for the changes to stay in the
+        ' oContact is a structure copy, so it must be written back for the changes to stay in the
         ' list.
-        m_Contact(i - 1) = sContact
+        m_Contact(i - 1) = oContact
 
       End If
     Next
@@ -857,9 +857,9 @@ Public Class PictureDial
 #End Region
 
 #Region "Add"
-  Public Shared Sub Add(ByVal sContact As Contacts.ContactRecord)
+  Public Shared Sub Add(ByVal oContact As Contacts.ContactRecord)
 
-    m_Contact.Add(sContact)
+    m_Contact.Add(oContact)
 
   End Sub
 #End Region
@@ -907,42 +907,42 @@ Public Class SpeedDial
     ' Index allows you to find the first entry for a letter in the list displayed
     Dim i As Integer = 0
     Dim PosOfChar As Integer = 0
-    Dim bInvalidCharAdded As Object = False
-    Dim sContact As Contacts.ContactRecord
+    Dim bInvalidCharAdded As Boolean = False
+    Dim oContact As Contacts.ContactRecord
 
-    Dim sRealContact As Microsoft.WindowsMobile.PocketOutlook.Contact
+    Dim oRealContact As Microsoft.WindowsMobile.PocketOutlook.Contact
     For i = 1 To Contacts.IndexString.Length
       m_Index(i - 1) = -1
 
     Next
 
     For i = 1 To m_Contact.Count
-      sContact = m_Contact(i - 1)
+      oContact = m_Contact(i - 1)
       ' Store original position:
-      PosOfChar = Contacts.IndexPosition(sContact.FileAs)
+      PosOfChar = Contacts.IndexPosition(oContact.FileAs)
 
       If PosOfChar = -1 Then
         If bInvalidCharAdded = False Then
           bInvalidCharAdded = True
           TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, "Contacts not indexed (invalid character)")
         End If
-        TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, sContact.FileAs)
+        TalroNix.WMLib.Log.AddToLog(My.Resources.PRODUCT, oContact.FileAs)
       Else
         If m_Index(PosOfChar) = -1 Then
           m_Index(PosOfChar) = i - 1
         End If
 
 
-        sRealContact = New Microsoft.WindowsMobile.PocketOutlook.Contact(sContact.ItemID)
+        oRealContact = New Microsoft.WindowsMobile.PocketOutlook.Contact(oContact.ItemID)
 
-        sContact.Picture = sRealContact.Picture
+        oContact.Picture = oRealContact.Picture
 
         ' This line ensures only single name displayed:
-        sContact.FirstName = IIf(sRealContact.FirstName <> "", sRealContact.FirstName, sRealContact.FileAs)
+        oContact.FirstName = IIf(oRealContact.FirstName <> "", oRealContact.FirstName, oRealContact.FileAs)
 
-        ' sContact is a structure copy, so it must be written back for the changes to stay in the
+        ' oContact is a structure copy, so it must be written back for the changes to stay in the
         ' list.
-        m_Contact(i - 1) = sContact
+        m_Contact(i - 1) = oContact
 
       End If
     Next
@@ -956,9 +956,9 @@ Public Class SpeedDial
 #End Region
 
 #Region "Add"
-  Public Shared Sub Add(ByVal sContact As Contacts.ContactRecord)
+  Public Shared Sub Add(ByVal oContact As Contacts.ContactRecord)
 
-    m_Contact.Add(sContact)
+    m_Contact.Add(oContact)
 
   End Sub
 #End Region

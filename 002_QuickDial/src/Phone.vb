@@ -30,15 +30,13 @@ Public Class Phone
     Public Shared Sub Dial()
         Dim Phone As New Microsoft.WindowsMobile.Telephony.Phone
         Dim bInUse As Boolean
-        Dim bPhoneInUseResult As Boolean = True
 
         bInUse = PhoneInUse()
 
-        ' Talk is placed only when no call is active. Otherwise the third menu button is disabled,
-        ' because bPhoneInUseResult is always True.
+        ' Talk is placed only when no call is active. Otherwise the third menu button is disabled.
         If bInUse = False Then
             Phone.Talk(PhoneNumber)
-        ElseIf bInUse = bPhoneInUseResult Then
+        Else
             formQuickDial.PictureButtonMenu3.Enabled = False
         End If
         

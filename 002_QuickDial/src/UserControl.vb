@@ -51,15 +51,13 @@ Public Class UserControl
     Public Shared Sub Close(Optional ByRef bResetStack As Boolean = False)
 
 
-        Dim blnCond As Boolean = True
-        ' Comparing with blnCond (True) just tests each condition. With more than one entry, the
-        ' current screen is popped and the one beneath it is shown.
-        If blnCond = ((Not bResetStack) And ControlStack.Count > 1) Then
+        ' With more than one entry, the current screen is popped and the one beneath it is shown.
+        If (Not bResetStack) And ControlStack.Count > 1 Then
             ControlStack.Pop()
             CurrentUserControl = ControlStack.Peek()
 
             Display()
-        ElseIf blnCond = ((Not bResetStack) And ControlStack.Count = 1) Then
+        ElseIf (Not bResetStack) And ControlStack.Count = 1 Then
             ControlStack.Clear()
             ControlStack.Push(UserControl.Control.MainMenu)
             CurrentUserControl = UserControl.Control.MainMenu

@@ -14,7 +14,7 @@ Public Class UserControlPlaceCall
 
     Public Shared sPhoneType As String
     Public Shared sContactName As String
-    Private Shared sContact As Contact
+    Private Shared oContact As Contact
 
     Private Shared m_ItemID As ItemId
     Private Shared iContactPictureX As Integer
@@ -97,7 +97,6 @@ Public Class UserControlPlaceCall
         GetInstance.PictureBoxBG.Image = My.Resources.QuickDial_Plain
         Cursor.Current = Cursors.Default
         m_ItemID = ItemID
-        SetPhoneButtonState()
         CheckLicense()
     End Sub
 
@@ -117,7 +116,7 @@ Public Class UserControlPlaceCall
     ''' True only when the phone is free and a number has been selected. It is used to enable the
     ''' dial button, Menu3.
     ''' </summary>
-    Private Shared Function SetPhoneButtonState() As Boolean
+    Private Shared Function CanDial() As Boolean
         If (Phone.PhoneInUse = False AndAlso bPhoneButtonEnabled) Then
             Return True
         End If
@@ -129,7 +128,6 @@ Public Class UserControlPlaceCall
         Dim bPhoneSelected As Boolean = False
         Dim haveSelectedPhone As Boolean = False
         Dim NumberOfPhoneButtonsShowing As Integer = 0
-        Dim x As Integer = 0
 
         bPhoneSelected = False
         haveSelectedPhone = False
@@ -138,28 +136,28 @@ Public Class UserControlPlaceCall
 
         ' The contact is kept in Shared state because the click handlers read its numbers and
         ' picture later.
-        sContact = New Contact(ItemID)
+        oContact = New Contact(ItemID)
 
         Select Case Settings.ShowNamesAs
             Case Contacts.ShowAs.FirstNameLastName
-                panelInstance.PictureButtonName.Text = sContact.FirstName & " " & sContact.LastName
+                panelInstance.PictureButtonName.Text = oContact.FirstName & " " & oContact.LastName
             Case Contacts.ShowAs.FirstNameOnly
-                panelInstance.PictureButtonName.Text = sContact.FirstName
+                panelInstance.PictureButtonName.Text = oContact.FirstName
             Case Else
-                panelInstance.PictureButtonName.Text = sContact.FileAs
+                panelInstance.PictureButtonName.Text = oContact.FileAs
         End Select
 
         ' The company is added only when it is not empty and differs from FileAs. For example,
         ' FileAs "Acme" with company "Acme" shows just "Acme".
-        If sContact.CompanyName <> "" And sContact.CompanyName <> sContact.FileAs Then
-            panelInstance.PictureButtonName.Text &= " (" & sContact.CompanyName & ")"
+        If oContact.CompanyName <> "" And oContact.CompanyName <> oContact.FileAs Then
+            panelInstance.PictureButtonName.Text &= " (" & oContact.CompanyName & ")"
         End If
 
-        If Not (sContact.Picture Is Nothing) Then
-            panelInstance.PictureButtonContactPicture.Image = sContact.Picture
+        If Not (oContact.Picture Is Nothing) Then
+            panelInstance.PictureButtonContactPicture.Image = oContact.Picture
         Else
             ' A contact with no picture shows the silhouette. The picture click handler checks
-            ' sContact.Picture, so the silhouette never enlarges.
+            ' oContact.Picture, so the silhouette never enlarges.
             panelInstance.PictureButtonContactPicture.Image = My.Resources.imgSilhouette_Contact
         End If
         ' These are the bounds that ResetPictureSize restores after the picture has been docked to
@@ -173,14 +171,14 @@ Public Class UserControlPlaceCall
 
 
         ' An empty number disables its button and blanks its text, so it cannot be picked.
-        If sContact.HomeTelephoneNumber = "" Then
+        If oContact.HomeTelephoneNumber = "" Then
             panelInstance.PictureButtonHome.Text = ""
             panelInstance.PictureButtonHome.Enabled = False
         Else
             panelInstance.PictureButtonHome.Enabled = True
             NumberOfPhoneButtonsShowing += 1
             If bPhoneSelected = True And haveSelectedPhone = False Then
-                Phone.PhoneNumber = sContact.HomeTelephoneNumber
+                Phone.PhoneNumber = oContact.HomeTelephoneNumber
                 RefreshButton("HOME", True)
                 RefreshButton("WORK")
                 RefreshButton("MOBILE")
@@ -188,14 +186,14 @@ Public Class UserControlPlaceCall
             End If
         End If
 
-        If sContact.BusinessTelephoneNumber = "" Then
+        If oContact.BusinessTelephoneNumber = "" Then
             panelInstance.PictureButtonWork.Text = ""
             panelInstance.PictureButtonWork.Enabled = False
         Else
             panelInstance.PictureButtonWork.Enabled = True
             NumberOfPhoneButtonsShowing += 1
             If bPhoneSelected = True And haveSelectedPhone = False Then
-                Phone.PhoneNumber = sContact.BusinessTelephoneNumber
+                Phone.PhoneNumber = oContact.BusinessTelephoneNumber
                 RefreshButton("HOME")
                 RefreshButton("WORK", True)
                 RefreshButton("MOBILE")
@@ -203,14 +201,14 @@ Public Class UserControlPlaceCall
             End If
         End If
 
-        If sContact.MobileTelephoneNumber = "" Then
+        If oContact.MobileTelephoneNumber = "" Then
             panelInstance.PictureButtonMobile.Text = ""
             panelInstance.PictureButtonMobile.Enabled = False
         Else
             panelInstance.PictureButtonMobile.Enabled = True
             NumberOfPhoneButtonsShowing += 1
             If bPhoneSelected = True And haveSelectedPhone = False Then
-                Phone.PhoneNumber = sContact.MobileTelephoneNumber
+                Phone.PhoneNumber = oContact.MobileTelephoneNumber
                 RefreshButton("HOME")
                 RefreshButton("WORK")
                 RefreshButton("MOBILE", True)
@@ -245,21 +243,21 @@ Public Class UserControlPlaceCall
 
     Private Sub PictureButtonHome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureButtonHome.Click
         ' The number must be set before RefreshButton, which shows Phone.PhoneNumber in the label.
-        Phone.PhoneNumber = sContact.HomeTelephoneNumber
+        Phone.PhoneNumber = oContact.HomeTelephoneNumber
         RefreshButton("HOME", True)
         RefreshButton("WORK")
         RefreshButton("MOBILE")
     End Sub
 
     Private Sub PictureButtonWork_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureButtonWork.Click
-        Phone.PhoneNumber = sContact.BusinessTelephoneNumber
+        Phone.PhoneNumber = oContact.BusinessTelephoneNumber
         RefreshButton("HOME")
         RefreshButton("WORK", True)
         RefreshButton("MOBILE")
     End Sub
 
     Private Sub PictureButtonMobile_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureButtonMobile.Click
-        Phone.PhoneNumber = sContact.MobileTelephoneNumber
+        Phone.PhoneNumber = oContact.MobileTelephoneNumber
         RefreshButton("HOME")
         RefreshButton("WORK")
         RefreshButton("MOBILE", True)
@@ -272,7 +270,7 @@ Public Class UserControlPlaceCall
     Private Sub RefreshButton(ByVal sButton As String, Optional ByVal bSetSelected As Boolean = False)
         If bSetSelected = True Then
             bPhoneButtonEnabled = True
-            formQuickDial.PictureButtonMenu3.Enabled = SetPhoneButtonState()
+            formQuickDial.PictureButtonMenu3.Enabled = CanDial()
         End If
         LabelPhoneNumber.Text = Phone.PhoneNumber
 
@@ -313,7 +311,7 @@ Public Class UserControlPlaceCall
     End Sub
 
     Private Sub PictureButtonContactPicture_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureButtonContactPicture.Click
-        If (sContact.Picture IsNot Nothing) Then
+        If (oContact.Picture IsNot Nothing) Then
 
             ' The picture toggles between its own bounds and filling the panel. While it fills the
             ' panel, menu buttons 1 to 3 are disabled. On restore, Menu3 is enabled only when a
@@ -329,7 +327,7 @@ Public Class UserControlPlaceCall
                     ResetPictureSize()
                     formQuickDial.PictureButtonMenu1.Enabled = True
                     formQuickDial.PictureButtonMenu2.Enabled = True
-                    formQuickDial.PictureButtonMenu3.Enabled = SetPhoneButtonState()
+                    formQuickDial.PictureButtonMenu3.Enabled = CanDial()
             End Select
         End If
     End Sub
@@ -352,10 +350,10 @@ Public Class UserControlPlaceCall
 
     Private Sub PictureButtonName_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PictureButtonName.Click
         formQuickDial.PictureButtonMenu2.Enabled = True
-        formQuickDial.PictureButtonMenu3.Enabled = SetPhoneButtonState()
+        formQuickDial.PictureButtonMenu3.Enabled = CanDial()
 
         ' Opens the contact's own dialog after menu buttons 2 and 3 are set.
-        sContact.ShowDialog()
+        oContact.ShowDialog()
     End Sub
 
 #End Region

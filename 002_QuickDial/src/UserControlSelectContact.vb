@@ -147,15 +147,15 @@ Public Class UserControlSelectContact
     ''' <summary>
     ''' The display name follows Settings.ShowNamesAs. Any other value falls back to FileAs.
     ''' </summary>
-    Public Shared Sub Add(ByVal sContact As Contacts.ContactRecord, ByVal iID As ItemId)
+    Public Shared Sub Add(ByVal oContact As Contacts.ContactRecord, ByVal iID As ItemId)
         Dim sItem As Listbox = Nothing
         Select Case Settings.ShowNamesAs
             Case Contacts.ShowAs.FirstNameLastName
-                sItem.Name = sContact.FirstName & " " & sContact.LastName
+                sItem.Name = oContact.FirstName & " " & oContact.LastName
             Case Contacts.ShowAs.FirstNameOnly
-                sItem.Name = sContact.FirstName
+                sItem.Name = oContact.FirstName
             Case Else
-                sItem.Name = sContact.FileAs
+                sItem.Name = oContact.FileAs
         End Select
         sItem.ItemID = iID
         sListbox.Add(sItem)
@@ -200,7 +200,7 @@ Public Class UserControlSelectContact
 
 
     Private Shared Sub ContactSelected()
-        Dim iContact As Object = panelInstance.ListBoxContacts.SelectedIndex
+        Dim iContact As Integer = panelInstance.ListBoxContacts.SelectedIndex
         Dim sItem As Listbox = Nothing
         sItem = sListbox.Item(iContact)
         Phone.SelectedContactId = sItem.ItemID

@@ -8,17 +8,13 @@ Public Class Version
 #Region " Shared Properties "
     Public Shared ReadOnly Property Major() As String
         Get
-            Dim s As String = Nothing
-            s = Assembly.GetExecutingAssembly().GetName().Version.Major
-            Return s
+            Return Assembly.GetExecutingAssembly().GetName().Version.Major
         End Get
     End Property
 
     Public Shared ReadOnly Property Minor() As String
         Get
-            Dim s As String = Nothing
-            s = Assembly.GetExecutingAssembly().GetName().Version.Minor
-            Return s
+            Return Assembly.GetExecutingAssembly().GetName().Version.Minor
         End Get
     End Property
 

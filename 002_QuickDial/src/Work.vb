@@ -12,13 +12,7 @@ Public Class Work
 
    Public Shared ReadOnly Property Contact(ByVal iIndex) As Contacts.ContactRecord
       Get
-         Dim node As Object = m_Contact.Item(iIndex)
-
-         If (node Is Nothing) Then
-            Return Nothing
-         Else
-            Return node
-         End If
+         Return m_Contact.Item(iIndex)
       End Get
    End Property
 
@@ -70,8 +64,8 @@ Public Class Work
       m_Contact.Clear()
    End Sub
 
-   Public Shared Sub Add(ByVal sContact As Contacts.ContactRecord)
-      m_Contact.Add(sContact)
+   Public Shared Sub Add(ByVal oContact As Contacts.ContactRecord)
+      m_Contact.Add(oContact)
    End Sub
 
 End Class

@@ -1,6 +1,5 @@
 Imports Microsoft.WindowsMobile.Telephony
 Imports Microsoft.WindowsMobile.Status
-Imports QuickDial.ApplicationButton.ButtonDelegate
 Imports QuickDial.ApplicationButton
 Imports QuickDial.UserControl
 Public Class userControlKeyboard

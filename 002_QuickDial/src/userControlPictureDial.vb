@@ -166,9 +166,9 @@ Public Class userControlPictureDial
     ''' The old highlight is cleared before the new one is set. While nothing is selected, 0 matches
     ''' no case and only the new button changes.
     ''' </summary>
-    Private Sub SelectContact(ByVal iNewSelection As Object)
+    Private Sub SelectContact(ByVal iNewSelection As Integer)
         ' A blank button past the contacts shown cannot be selected.
-        If CType(iNewSelection, Integer) > PictureDial.Count Then Exit Sub
+        If iNewSelection > PictureDial.Count Then Exit Sub
         'what is currently selected?
         Select Case iCurrentSelection
             Case 1
@@ -191,7 +191,7 @@ Public Class userControlPictureDial
                 PictureButton9.SelectedState = False
         End Select
         'Make new contact selected
-        iCurrentSelection = CType(iNewSelection, Integer)
+        iCurrentSelection = iNewSelection
         'Leave soft key open
         formQuickDial.PictureButtonMenu3.Enabled = True
 

@@ -292,9 +292,9 @@ Public Class userControlPopupMenu
             formQuickDial.Focus()
             formQuickDial.PictureButtonMenu1.SelectedState = False
 
-            Dim subDelegrate As delegatePopupClickEvent = DirectCast(objPopupMenuOption.SubDelegate, delegatePopupClickEvent)
+            Dim clickEvent As delegatePopupClickEvent = DirectCast(objPopupMenuOption.SubDelegate, delegatePopupClickEvent)
             ' Exceptions thrown by the chosen action are also shown by the catch below.
-            subDelegrate()
+            clickEvent()
         Catch ex As Exception
             MessageBox.Show(ex.Message, "TalroNix QuickDial", MessageBoxButtons.OK, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button1)
         End Try

@@ -116,7 +116,7 @@ Public Class userControlShortcuts
     ''' <summary>
     ''' Moves the selection outline from the previously selected tile to the tapped one.
     ''' </summary>
-    Private Sub RefreshButton(ByVal iNewShortcut As Object)
+    Private Sub RefreshButton(ByVal iNewShortcut As Integer)
         ' A tile with an empty command line cannot be selected. The earlier selection and
         ' PictureButtonMenu3 are left as they were.
         If (Settings.Shortcut(iNewShortcut - 1).CommandLine = "") Then
@@ -149,9 +149,7 @@ Public Class userControlShortcuts
         ' PictureButtonMenu3 is enabled only once a tile with a command line has been chosen.
         formQuickDial.PictureButtonMenu3.Enabled = True
 
-        ' The parameter is declared as Object, so it is converted before being compared against
-        ' the Integer cases.
-        iSelectedShortcut = CInt(iNewShortcut)
+        iSelectedShortcut = iNewShortcut
         Select Case iSelectedShortcut
             Case 1
                 PictureButtonApp1.SelectedState = True
