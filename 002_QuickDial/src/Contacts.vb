@@ -785,7 +785,7 @@ Public Class PictureDial
   ''' This is the same lookup as Contacts.Index. The first character must be in IndexString,
   ''' otherwise the array access throws.
   ''' </summary>
-  Public Shared Function InitialiseIndex(ByVal sString As String) As Integer
+  Public Shared Function Index(ByVal sString As String) As Integer
     ' Return the index, based on character passed
     Dim i As Integer
     Dim sChar As String
@@ -888,7 +888,7 @@ Public Class SpeedDial
     End Get
   End Property
 
-  Public Shared Function InitialiseIndex(ByVal sString As String) As Integer
+  Public Shared Function Index(ByVal sString As String) As Integer
     ' Return the index, based on character passed
     Dim i As Integer
     Dim sChar As String

@@ -28,14 +28,14 @@ Public Class Phone
     End Property
 
     Public Shared Sub Dial()
-        Dim Phone As New Microsoft.WindowsMobile.Telephony.Phone
+        Dim oPhone As New Microsoft.WindowsMobile.Telephony.Phone
         Dim bInUse As Boolean
 
         bInUse = PhoneInUse()
 
         ' Talk is placed only when no call is active. Otherwise the third menu button is disabled.
         If bInUse = False Then
-            Phone.Talk(PhoneNumber)
+            oPhone.Talk(PhoneNumber)
         Else
             formQuickDial.PictureButtonMenu3.Enabled = False
         End If

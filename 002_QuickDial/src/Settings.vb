@@ -121,7 +121,7 @@ Public Class Settings
         ' Stored as the enum's integer value; anything that cannot be converted falls back to
         ' SearchAll.
         Try
-            sKey = Registry.GetValue(My.Resources.RegistryKeyname & "\Config", "DefaultSearchType", CType(0, String))
+            sKey = Registry.GetValue(My.Resources.RegistryKeyname & "\Config", "DefaultSearchType", "0")
             m_DefaultSearchType = CType(sKey, Phone.SearchTypes)
         Catch ex As Exception
             m_DefaultSearchType = Phone.SearchTypes.SearchAll
@@ -129,7 +129,7 @@ Public Class Settings
 
         ' Falls back to FileAs if the stored value cannot be converted.
         Try
-            sKey = Registry.GetValue(My.Resources.RegistryKeyname & "\Config", "ShowNamesAs", CType(0, String))
+            sKey = Registry.GetValue(My.Resources.RegistryKeyname & "\Config", "ShowNamesAs", "0")
             m_ShowNamesAs = CType(sKey, Contacts.ShowAs)
         Catch ex As Exception
             m_ShowNamesAs = Contacts.ShowAs.FileAs

@@ -56,7 +56,7 @@ Public Class formQuickDial
   End Sub
 
   Private Sub Contacts_ListChanged(ByVal sender As Object, _
-            ByVal ListChangedEventArgs As System.EventArgs)
+            ByVal e As System.EventArgs)
   End Sub
 
 #Region "PictureButton Methods"
