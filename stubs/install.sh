@@ -7,7 +7,7 @@
 set -e
 key="$HOME/.mono/registry/CurrentUser/software/talronix/quickdial"
 mkdir -p "$key" /windows
-[ -e /Windows ] || [ -L /Windows ] || ln -s windows /Windows
+[ -e /Windows ] || ln -s windows /Windows
 [ -f "$key/values.xml" ] || printf '<values>\n<value name="Publisher"\ntype="string">%s</value>\n</values>\n' "${1:-1}" > "$key/values.xml"
 device="${WM_DEVICE_DIR:-$HOME/.wmdevice}"
 mkdir -p "$device"
